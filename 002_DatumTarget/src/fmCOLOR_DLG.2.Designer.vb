@@ -1,0 +1,52 @@
+Partial Class fmCOLOR_DLG
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents C10 As System.Windows.Forms.Panel
+    Friend WithEvents C12 As System.Windows.Forms.Panel
+    Friend WithEvents C14 As System.Windows.Forms.Panel
+    Friend WithEvents C16 As System.Windows.Forms.Panel
+    Friend WithEvents C18 As System.Windows.Forms.Panel
+    Friend WithEvents C11 As System.Windows.Forms.Panel
+    Friend WithEvents C13 As System.Windows.Forms.Panel
+    Friend WithEvents C15 As System.Windows.Forms.Panel
+    Friend WithEvents C17 As System.Windows.Forms.Panel
+    Friend WithEvents C19 As System.Windows.Forms.Panel
+    Friend WithEvents C1 As System.Windows.Forms.Panel
+    Friend WithEvents C2 As System.Windows.Forms.Panel
+    Friend WithEvents C3 As System.Windows.Forms.Panel
+    Friend WithEvents C4 As System.Windows.Forms.Panel
+    Friend WithEvents C5 As System.Windows.Forms.Panel
+    Friend WithEvents C6 As System.Windows.Forms.Panel
+    Friend WithEvents C7 As System.Windows.Forms.Panel
+    Friend WithEvents C8 As System.Windows.Forms.Panel
+    Friend WithEvents C9 As System.Windows.Forms.Panel
+    Friend WithEvents C29 As System.Windows.Forms.Panel
+    Friend WithEvents C27 As System.Windows.Forms.Panel
+    Friend WithEvents C25 As System.Windows.Forms.Panel
+    Friend WithEvents C23 As System.Windows.Forms.Panel
+    Friend WithEvents C21 As System.Windows.Forms.Panel
+    Friend WithEvents C28 As System.Windows.Forms.Panel
+    Friend WithEvents C26 As System.Windows.Forms.Panel
+    Friend WithEvents C24 As System.Windows.Forms.Panel
+    Friend WithEvents C22 As System.Windows.Forms.Panel
+    Friend WithEvents C20 As System.Windows.Forms.Panel
+    Friend WithEvents C39 As System.Windows.Forms.Panel
+    Friend WithEvents C37 As System.Windows.Forms.Panel
+    Friend WithEvents C35 As System.Windows.Forms.Panel
+    Friend WithEvents C33 As System.Windows.Forms.Panel
+    Friend WithEvents C31 As System.Windows.Forms.Panel
+    Friend WithEvents C38 As System.Windows.Forms.Panel
+    Friend WithEvents C36 As System.Windows.Forms.Panel
+    Friend WithEvents C34 As System.Windows.Forms.Panel
+    Friend WithEvents C32 As System.Windows.Forms.Panel
+    Friend WithEvents C30 As System.Windows.Forms.Panel
+    Friend WithEvents C49 As System.Windows.Forms.Panel
+    Friend WithEvents C47 As System.Windows.Forms.Panel
+    Friend WithEvents C45 As System.Windows.Forms.Panel
+    Friend WithEvents C43 As System.Windows.Forms.Panel
+    Friend WithEvents C41 As System.Windows.Forms.Panel
+    Friend WithEvents C48 As System.Windows.Forms.Panel
+    Friend WithEvents C46 As System.Windows.Forms.Panel
+    Friend WithEvents C44 As System.Windows.Forms.Panel
+    Friend WithEvents C42 As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,53 @@
+Partial Class fmCOLOR_DLG
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents C40 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents C59 As System.Windows.Forms.Panel
+    Friend WithEvents C57 As System.Windows.Forms.Panel
+    Friend WithEvents C55 As System.Windows.Forms.Panel
+    Friend WithEvents C53 As System.Windows.Forms.Panel
+    Friend WithEvents C51 As System.Windows.Forms.Panel
+    Friend WithEvents C58 As System.Windows.Forms.Panel
+    Friend WithEvents C56 As System.Windows.Forms.Panel
+    Friend WithEvents C54 As System.Windows.Forms.Panel
+    Friend WithEvents C52 As System.Windows.Forms.Panel
+    Friend WithEvents C50 As System.Windows.Forms.Panel
+    Friend WithEvents C69 As System.Windows.Forms.Panel
+    Friend WithEvents C67 As System.Windows.Forms.Panel
+    Friend WithEvents C65 As System.Windows.Forms.Panel
+    Friend WithEvents C63 As System.Windows.Forms.Panel
+    Friend WithEvents C61 As System.Windows.Forms.Panel
+    Friend WithEvents C68 As System.Windows.Forms.Panel
+    Friend WithEvents C66 As System.Windows.Forms.Panel
+    Friend WithEvents C64 As System.Windows.Forms.Panel
+    Friend WithEvents C62 As System.Windows.Forms.Panel
+    Friend WithEvents C60 As System.Windows.Forms.Panel
+    Friend WithEvents C79 As System.Windows.Forms.Panel
+    Friend WithEvents C77 As System.Windows.Forms.Panel
+    Friend WithEvents C75 As System.Windows.Forms.Panel
+    Friend WithEvents C73 As System.Windows.Forms.Panel
+    Friend WithEvents C71 As System.Windows.Forms.Panel
+    Friend WithEvents C78 As System.Windows.Forms.Panel
+    Friend WithEvents C76 As System.Windows.Forms.Panel
+    Friend WithEvents C74 As System.Windows.Forms.Panel
+    Friend WithEvents C72 As System.Windows.Forms.Panel
+    Friend WithEvents C70 As System.Windows.Forms.Panel
+    Friend WithEvents C89 As System.Windows.Forms.Panel
+    Friend WithEvents C87 As System.Windows.Forms.Panel
+    Friend WithEvents C85 As System.Windows.Forms.Panel
+    Friend WithEvents C83 As System.Windows.Forms.Panel
+    Friend WithEvents C81 As System.Windows.Forms.Panel
+    Friend WithEvents C88 As System.Windows.Forms.Panel
+    Friend WithEvents C86 As System.Windows.Forms.Panel
+    Friend WithEvents C84 As System.Windows.Forms.Panel
+    Friend WithEvents C82 As System.Windows.Forms.Panel
+    Friend WithEvents C80 As System.Windows.Forms.Panel
+    Friend WithEvents C99 As System.Windows.Forms.Panel
+    Friend WithEvents C97 As System.Windows.Forms.Panel
+    Friend WithEvents C95 As System.Windows.Forms.Panel
+    Friend WithEvents C93 As System.Windows.Forms.Panel
+End Class

@@ -1,0 +1,52 @@
+Partial Class fmCOLOR_DLG
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents C91 As System.Windows.Forms.Panel
+    Friend WithEvents C98 As System.Windows.Forms.Panel
+    Friend WithEvents C96 As System.Windows.Forms.Panel
+    Friend WithEvents C94 As System.Windows.Forms.Panel
+    Friend WithEvents C92 As System.Windows.Forms.Panel
+    Friend WithEvents C90 As System.Windows.Forms.Panel
+    Friend WithEvents C109 As System.Windows.Forms.Panel
+    Friend WithEvents C107 As System.Windows.Forms.Panel
+    Friend WithEvents C105 As System.Windows.Forms.Panel
+    Friend WithEvents C103 As System.Windows.Forms.Panel
+    Friend WithEvents C101 As System.Windows.Forms.Panel
+    Friend WithEvents C108 As System.Windows.Forms.Panel
+    Friend WithEvents C106 As System.Windows.Forms.Panel
+    Friend WithEvents C104 As System.Windows.Forms.Panel
+    Friend WithEvents C102 As System.Windows.Forms.Panel
+    Friend WithEvents C100 As System.Windows.Forms.Panel
+    Friend WithEvents C119 As System.Windows.Forms.Panel
+    Friend WithEvents C117 As System.Windows.Forms.Panel
+    Friend WithEvents C115 As System.Windows.Forms.Panel
+    Friend WithEvents C113 As System.Windows.Forms.Panel
+    Friend WithEvents C111 As System.Windows.Forms.Panel
+    Friend WithEvents C118 As System.Windows.Forms.Panel
+    Friend WithEvents C116 As System.Windows.Forms.Panel
+    Friend WithEvents C114 As System.Windows.Forms.Panel
+    Friend WithEvents C112 As System.Windows.Forms.Panel
+    Friend WithEvents C110 As System.Windows.Forms.Panel
+    Friend WithEvents C129 As System.Windows.Forms.Panel
+    Friend WithEvents C127 As System.Windows.Forms.Panel
+    Friend WithEvents C125 As System.Windows.Forms.Panel
+    Friend WithEvents C123 As System.Windows.Forms.Panel
+    Friend WithEvents C121 As System.Windows.Forms.Panel
+    Friend WithEvents C128 As System.Windows.Forms.Panel
+    Friend WithEvents C126 As System.Windows.Forms.Panel
+    Friend WithEvents C124 As System.Windows.Forms.Panel
+    Friend WithEvents C122 As System.Windows.Forms.Panel
+    Friend WithEvents C120 As System.Windows.Forms.Panel
+    Friend WithEvents C139 As System.Windows.Forms.Panel
+    Friend WithEvents C137 As System.Windows.Forms.Panel
+    Friend WithEvents C135 As System.Windows.Forms.Panel
+    Friend WithEvents C133 As System.Windows.Forms.Panel
+    Friend WithEvents C131 As System.Windows.Forms.Panel
+    Friend WithEvents C138 As System.Windows.Forms.Panel
+    Friend WithEvents C136 As System.Windows.Forms.Panel
+    Friend WithEvents C134 As System.Windows.Forms.Panel
+    Friend WithEvents C132 As System.Windows.Forms.Panel
+    Friend WithEvents C130 As System.Windows.Forms.Panel
+    Friend WithEvents C149 As System.Windows.Forms.Panel
+    Friend WithEvents C147 As System.Windows.Forms.Panel
+End Class

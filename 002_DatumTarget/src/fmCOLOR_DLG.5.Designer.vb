@@ -1,0 +1,52 @@
+Partial Class fmCOLOR_DLG
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents C145 As System.Windows.Forms.Panel
+    Friend WithEvents C143 As System.Windows.Forms.Panel
+    Friend WithEvents C141 As System.Windows.Forms.Panel
+    Friend WithEvents C148 As System.Windows.Forms.Panel
+    Friend WithEvents C146 As System.Windows.Forms.Panel
+    Friend WithEvents C144 As System.Windows.Forms.Panel
+    Friend WithEvents C142 As System.Windows.Forms.Panel
+    Friend WithEvents C140 As System.Windows.Forms.Panel
+    Friend WithEvents C159 As System.Windows.Forms.Panel
+    Friend WithEvents C157 As System.Windows.Forms.Panel
+    Friend WithEvents C155 As System.Windows.Forms.Panel
+    Friend WithEvents C153 As System.Windows.Forms.Panel
+    Friend WithEvents C151 As System.Windows.Forms.Panel
+    Friend WithEvents C158 As System.Windows.Forms.Panel
+    Friend WithEvents C156 As System.Windows.Forms.Panel
+    Friend WithEvents C154 As System.Windows.Forms.Panel
+    Friend WithEvents C152 As System.Windows.Forms.Panel
+    Friend WithEvents C150 As System.Windows.Forms.Panel
+    Friend WithEvents C169 As System.Windows.Forms.Panel
+    Friend WithEvents C167 As System.Windows.Forms.Panel
+    Friend WithEvents C165 As System.Windows.Forms.Panel
+    Friend WithEvents C163 As System.Windows.Forms.Panel
+    Friend WithEvents C161 As System.Windows.Forms.Panel
+    Friend WithEvents C168 As System.Windows.Forms.Panel
+    Friend WithEvents C166 As System.Windows.Forms.Panel
+    Friend WithEvents C164 As System.Windows.Forms.Panel
+    Friend WithEvents C162 As System.Windows.Forms.Panel
+    Friend WithEvents C160 As System.Windows.Forms.Panel
+    Friend WithEvents C179 As System.Windows.Forms.Panel
+    Friend WithEvents C177 As System.Windows.Forms.Panel
+    Friend WithEvents C175 As System.Windows.Forms.Panel
+    Friend WithEvents C173 As System.Windows.Forms.Panel
+    Friend WithEvents C171 As System.Windows.Forms.Panel
+    Friend WithEvents C178 As System.Windows.Forms.Panel
+    Friend WithEvents C176 As System.Windows.Forms.Panel
+    Friend WithEvents C174 As System.Windows.Forms.Panel
+    Friend WithEvents C172 As System.Windows.Forms.Panel
+    Friend WithEvents C170 As System.Windows.Forms.Panel
+    Friend WithEvents C189 As System.Windows.Forms.Panel
+    Friend WithEvents C187 As System.Windows.Forms.Panel
+    Friend WithEvents C185 As System.Windows.Forms.Panel
+    Friend WithEvents C183 As System.Windows.Forms.Panel
+    Friend WithEvents C181 As System.Windows.Forms.Panel
+    Friend WithEvents C188 As System.Windows.Forms.Panel
+    Friend WithEvents C186 As System.Windows.Forms.Panel
+    Friend WithEvents C184 As System.Windows.Forms.Panel
+    Friend WithEvents C182 As System.Windows.Forms.Panel
+    Friend WithEvents C180 As System.Windows.Forms.Panel
+End Class

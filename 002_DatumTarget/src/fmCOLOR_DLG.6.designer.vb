@@ -1,0 +1,52 @@
+Partial Class fmCOLOR_DLG
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents C199 As System.Windows.Forms.Panel
+    Friend WithEvents C197 As System.Windows.Forms.Panel
+    Friend WithEvents C195 As System.Windows.Forms.Panel
+    Friend WithEvents C193 As System.Windows.Forms.Panel
+    Friend WithEvents C191 As System.Windows.Forms.Panel
+    Friend WithEvents C198 As System.Windows.Forms.Panel
+    Friend WithEvents C196 As System.Windows.Forms.Panel
+    Friend WithEvents C194 As System.Windows.Forms.Panel
+    Friend WithEvents C192 As System.Windows.Forms.Panel
+    Friend WithEvents C190 As System.Windows.Forms.Panel
+    Friend WithEvents C209 As System.Windows.Forms.Panel
+    Friend WithEvents C207 As System.Windows.Forms.Panel
+    Friend WithEvents C205 As System.Windows.Forms.Panel
+    Friend WithEvents C203 As System.Windows.Forms.Panel
+    Friend WithEvents C201 As System.Windows.Forms.Panel
+    Friend WithEvents C208 As System.Windows.Forms.Panel
+    Friend WithEvents C206 As System.Windows.Forms.Panel
+    Friend WithEvents C204 As System.Windows.Forms.Panel
+    Friend WithEvents C202 As System.Windows.Forms.Panel
+    Friend WithEvents C200 As System.Windows.Forms.Panel
+    Friend WithEvents C219 As System.Windows.Forms.Panel
+    Friend WithEvents C217 As System.Windows.Forms.Panel
+    Friend WithEvents C215 As System.Windows.Forms.Panel
+    Friend WithEvents C213 As System.Windows.Forms.Panel
+    Friend WithEvents C211 As System.Windows.Forms.Panel
+    Friend WithEvents C218 As System.Windows.Forms.Panel
+    Friend WithEvents C216 As System.Windows.Forms.Panel
+    Friend WithEvents C214 As System.Windows.Forms.Panel
+    Friend WithEvents C212 As System.Windows.Forms.Panel
+    Friend WithEvents C210 As System.Windows.Forms.Panel
+    Friend WithEvents C229 As System.Windows.Forms.Panel
+    Friend WithEvents C227 As System.Windows.Forms.Panel
+    Friend WithEvents C225 As System.Windows.Forms.Panel
+    Friend WithEvents C223 As System.Windows.Forms.Panel
+    Friend WithEvents C221 As System.Windows.Forms.Panel
+    Friend WithEvents C228 As System.Windows.Forms.Panel
+    Friend WithEvents C226 As System.Windows.Forms.Panel
+    Friend WithEvents C224 As System.Windows.Forms.Panel
+    Friend WithEvents C222 As System.Windows.Forms.Panel
+    Friend WithEvents C220 As System.Windows.Forms.Panel
+    Friend WithEvents C239 As System.Windows.Forms.Panel
+    Friend WithEvents C237 As System.Windows.Forms.Panel
+    Friend WithEvents C235 As System.Windows.Forms.Panel
+    Friend WithEvents C233 As System.Windows.Forms.Panel
+    Friend WithEvents C231 As System.Windows.Forms.Panel
+    Friend WithEvents C238 As System.Windows.Forms.Panel
+    Friend WithEvents C236 As System.Windows.Forms.Panel
+    Friend WithEvents C234 As System.Windows.Forms.Panel
+End Class
