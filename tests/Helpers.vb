@@ -1,0 +1,70 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' A fresh settings folder registered as StylePath, an empty drawing in the stand-in CAD, and a
+''' timer that answers the modal windows that a dialog opens: each message box is recorded and
+''' closed, and each other dialog is handed to the action queued for it.
+''' </summary>
+Public Class Session
+    Implements IDisposable
+
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "mdraf-test-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Cad As New MDrafWin.Application
+    Private ReadOnly m_Dialogs As New Queue(Of Action(Of Form))
+    Private WithEvents m_Timer As New Timer With {.Interval = 50, .Enabled = True}
+
+    Public Sub New(Optional ByVal ini As String = "", Optional ByVal picks As String = "")
+        MDrafWin.Program.Register(Folder, Folder)
+        File.WriteAllText(IniFile, ini)
+        File.WriteAllText(Path.Combine(Folder, "picks.txt"), picks)
+        Environment.SetEnvironmentVariable("MDRAF_PICKS", Path.Combine(Folder, "picks.txt"))
+        Cad.ActiveDocument.DB.Entities.Clear()
+        Cad.Enable = True
+    End Sub
+
+    Public ReadOnly Property IniFile As String
+        Get
+            Return Path.Combine(Folder, "DrawEx.ini")
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Starts a dialog as its program does, and shows it.
+    ''' </summary>
+    Public Function Start(Of T As Form)(ByVal frm As T) As T
+        DatumTarget.MdMain.StartDialog(frm)
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    Public Sub OnDialog(ByVal action As Action(Of Form))
+        m_Dialogs.Enqueue(action)
+    End Sub
+
+    Public ReadOnly Property Drawing As List(Of MDrafWin.Entity)
+        Get
+            Return Cad.ActiveDocument.DB.Entities
+        End Get
+    End Property
+
+    Private Sub m_Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_Timer.Tick
+        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If frm.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)))
+                frm.Close()
+            ElseIf frm.Modal AndAlso frm.Visible AndAlso m_Dialogs.Count > 0 Then
+                m_Dialogs.Dequeue()(frm)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_Timer.Dispose()
+        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            frm.Dispose()
+        Next
+        Directory.Delete(Folder, True)
+    End Sub
+End Class
