@@ -2,7 +2,7 @@
 # Builds both programs, the stand-ins and the tests into out/, then runs the tests under Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build tests/Tests.vbproj -nologo -v quiet
+dotnet build tests/Tests.vbproj -nologo -v quiet --disable-build-servers
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 export MONO_IOMAP=all MONO_REGISTRY_PATH="$(mktemp -d)"
 status=0

@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' A fresh settings folder registered as StylePath, an empty drawing in the stand-in CAD, and a
+''' A fresh settings folder registered as StylePath, a new empty drawing in the stand-in CAD, and a
 ''' timer that answers the modal windows that a dialog opens: each message box is recorded and
 ''' closed, and each other dialog is handed to the action queued for it.
 ''' </summary>
@@ -19,7 +19,8 @@ Public Class Session
         File.WriteAllText(IniFile, ini)
         File.WriteAllText(Path.Combine(Folder, "picks.txt"), picks)
         Environment.SetEnvironmentVariable("MDRAF_PICKS", Path.Combine(Folder, "picks.txt"))
-        Cad.ActiveDocument.DB.Entities.Clear()
+        File.WriteAllText(Path.Combine(Folder, "empty.drw"), "")
+        Cad.OpenFile(Path.Combine(Folder, "empty.drw"))
         Cad.Enable = True
     End Sub
 
@@ -48,6 +49,23 @@ Public Class Session
             Return Cad.ActiveDocument.DB.Entities
         End Get
     End Property
+
+    ''' <summary>
+    ''' The drawing as the stand-in prints it, without the entity numbers.
+    ''' </summary>
+    Public Function Lines() As String()
+        Return Drawing.Select(Function(ent) ent.ToString().Substring(ent.ToString().IndexOf(" "c) + 1)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Types text into a box and moves the focus on, as a user does.
+    ''' </summary>
+    Public Sub Enter(ByVal box As Control, ByVal text As String)
+        box.FindForm().ActiveControl = box
+        box.Text = text
+        box.FindForm().SelectNextControl(box, True, True, True, True)
+        Application.DoEvents()
+    End Sub
 
     Private Sub m_Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_Timer.Tick
         For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()

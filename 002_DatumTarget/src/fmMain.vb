@@ -723,10 +723,10 @@ Public Class fmMain
             ang = Getangle(pPss(0), pPss(1), aCool(0), aCool(1))
             LenG = GetDistance(pPss(0), pPss(1), aCool(0), aCool(1))
 
-            ' pV2 lies dHalf from the centre towards the tip, so the leader runs from the tip to
-            ' that point. Example: centre (0,0), tip (10,0) and size 4 give dHalf 2, ratio 0.2 and
-            ' pV2 (2,0), so the leader runs from (10,0) to (2,0).
-            dHalf = psMold / 2
+            ' pV2 lies dHalf, the circle's radius, from the centre towards the tip, so the leader
+            ' runs from the tip to the circle. Example: centre (0,0), tip (10,0), size 4 and scale 1
+            ' give dHalf 2, ratio 0.2 and pV2 (2,0), so the leader runs from (10,0) to (2,0).
+            dHalf = psMold / 2 / hn_scale
             VecMidP = mdsVclcSubVec(VecP2, VecP1)
             VecMidP = mdsVclcMulVec(dHalf / LenG, VecMidP)
             pV2 = mdsVclcAddVec(VecMidP, VecP1)
