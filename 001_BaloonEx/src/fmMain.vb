@@ -703,10 +703,10 @@ exitcase:
             lr = lr + 360
         End If
 
-        ' Both comparisons are strict. When lr equals a vertex angle exactly, no span matches and
-        ' Pnt keeps its initial 0, so the first edge is used.
+        ' The lower bound is inclusive, so a direction that meets a vertex exactly takes the edge
+        ' that starts at that vertex.
         For i = 0 To num - 1
-            If Deg(i) < lr AndAlso Deg(i + 1) > lr Then
+            If Deg(i) <= lr AndAlso Deg(i + 1) > lr Then
                 Pnt = i
                 Exit For
             End If
