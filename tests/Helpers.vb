@@ -3,7 +3,8 @@
 ''' <summary>
 ''' A fresh settings folder registered as StylePath, a new empty drawing in the stand-in CAD, and a
 ''' timer that answers the modal windows that a dialog opens: each message box is recorded and
-''' closed, and each other dialog is handed to the action queued for it.
+''' closed, and each other dialog is handed to the action queued for it; what fails there fails
+''' the test when the session ends.
 ''' </summary>
 Public Class Session
     Implements IDisposable
@@ -12,7 +13,11 @@ Public Class Session
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly Cad As New MDrafWin.Application
     Private ReadOnly m_Dialogs As New Queue(Of Action(Of Form))
-    Private WithEvents m_Timer As New Timer With {.Interval = 50, .Enabled = True}
+    Private m_Failure As Exception
+    ' Two timers: a timer does not tick again while its own handler runs, and a dialog's action
+    ' may open message boxes.
+    Private WithEvents m_MessageTimer As New Timer With {.Interval = 50, .Enabled = True}
+    Private WithEvents m_DialogTimer As New Timer With {.Interval = 50, .Enabled = True}
 
     Public Sub New(Optional ByVal ini As String = "", Optional ByVal picks As String = "")
         MDrafWin.Program.Register(Folder, Folder)
@@ -67,22 +72,35 @@ Public Class Session
         Application.DoEvents()
     End Sub
 
-    Private Sub m_Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_Timer.Tick
+    Private Sub m_MessageTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_MessageTimer.Tick
         For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If frm.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)))
                 frm.Close()
-            ElseIf frm.Modal AndAlso frm.Visible AndAlso m_Dialogs.Count > 0 Then
-                m_Dialogs.Dequeue()(frm)
+            End If
+        Next
+    End Sub
+
+    Private Sub m_DialogTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles m_DialogTimer.Tick
+        For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If frm.Modal AndAlso frm.Visible AndAlso frm.GetType().Name <> "MessageBoxForm" AndAlso m_Dialogs.Count > 0 Then
+                Try
+                    m_Dialogs.Dequeue()(frm)
+                Catch ex As Exception
+                    m_Failure = ex
+                    frm.Close()
+                End Try
             End If
         Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        m_Timer.Dispose()
+        m_MessageTimer.Dispose()
+        m_DialogTimer.Dispose()
         For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             frm.Dispose()
         Next
         Directory.Delete(Folder, True)
+        If m_Failure IsNot Nothing Then Throw m_Failure
     End Sub
 End Class

@@ -201,11 +201,14 @@ Public Class fmSetup
         ' CInt throw.
         Dim arryRet() As String = strArray.Split(","c)
 
-        ' Checking a radio button here runs its handler, which calls EnableFrame.
+        ' Checking a radio button here runs its handler, which calls EnableFrame. A non-zero flag
+        ' means numbers (optType0), as btn_ok_Click writes it.
         If (CInt(arryRet(0)) <> 0) Then
-            optType1.Checked = True
-        Else
             optType0.Checked = True
+        Else
+            optType1.Checked = True
+            ' Mono checks the radio button that takes the focus when the dialog opens.
+            ActiveControl = optType1
         End If
 
         txtnFNum.Text = arryRet(1)
