@@ -11,6 +11,7 @@ Public Class Session
 
     Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "mdraf-test-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly Titles As New List(Of String)
     Public ReadOnly Cad As New MDrafWin.Application
     Private ReadOnly m_Dialogs As New Queue(Of Action(Of Form))
     Private m_Failure As Exception
@@ -45,6 +46,24 @@ Public Class Session
         Return frm
     End Function
 
+    ''' <summary>
+    ''' Raises a control's event as the window system does, through its On method: OnClick,
+    ''' OnMouseMove, OnMouseClick.
+    ''' </summary>
+    Public Shared Sub Raise(ByVal ctl As Control, ByVal onMethod As String, ByVal args As EventArgs)
+        ctl.GetType().GetMethod(onMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {args})
+    End Sub
+
+    ''' <summary>
+    ''' The colour that an owner-drawn list paints in the middle of its item's swatch.
+    ''' </summary>
+    Public Shared Function ItemColor(ByVal list As ComboBox, ByVal index As Integer) As System.Drawing.Color
+        Using bmp As New System.Drawing.Bitmap(100, 16), g = System.Drawing.Graphics.FromImage(bmp)
+            Raise(list, "OnDrawItem", New DrawItemEventArgs(g, list.Font, New System.Drawing.Rectangle(0, 0, 100, 16), index, DrawItemState.None))
+            Return System.Drawing.Color.FromArgb(bmp.GetPixel(50, 6).ToArgb())
+        End Using
+    End Function
+
     Public Sub OnDialog(ByVal action As Action(Of Form))
         m_Dialogs.Enqueue(action)
     End Sub
@@ -76,6 +95,7 @@ Public Class Session
         For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If frm.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)))
+                Titles.Add(frm.Text)
                 frm.Close()
             End If
         Next
