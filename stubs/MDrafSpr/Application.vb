@@ -9,10 +9,11 @@ Imports System.IO
 
 Public Module Program
     Const StyleKey As String = "Software\Sybelix\Spirit\2014\General"
-    Const ExecKey As String = "Software\Mutoh\Spirit\2011\General"
+    Public Const ExecKey As String = "Software\Mutoh\Spirit\2011\General"
 
     Sub Main()
-        Dim folder As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
+        ' Started as ExecPath & "\MDrafSpr.exe", the program's path may hold a backslash.
+        Dim folder As String = Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location.Replace("\"c, Path.DirectorySeparatorChar))
         Register(Path.Combine(folder, "Style"), folder)
     End Sub
 
@@ -218,13 +219,14 @@ Public Class Document
     End Sub
 
     ''' <summary>
-    ''' Prints the entities whose points all lie inside the rectangle.
+    ''' Prints the entities that lie wholly inside the rectangle.
     ''' </summary>
     Public Sub RedrawRect(ByVal minPt As Double(), ByVal maxPt As Double())
         For Each ent In DB.Entities
             Dim inside As Boolean = True
             For i = 0 To ent.Points.Count - 2 Step 2
-                inside = inside AndAlso ent.Points(i) >= minPt(0) AndAlso ent.Points(i) <= maxPt(0) AndAlso ent.Points(i + 1) >= minPt(1) AndAlso ent.Points(i + 1) <= maxPt(1)
+                inside = inside AndAlso ent.Points(i) - ent.Radius >= minPt(0) AndAlso ent.Points(i) + ent.Radius <= maxPt(0) AndAlso
+                    ent.Points(i + 1) - ent.Radius >= minPt(1) AndAlso ent.Points(i + 1) + ent.Radius <= maxPt(1)
             Next
             If inside Then Console.WriteLine(ent.ToString())
         Next
