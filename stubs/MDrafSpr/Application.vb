@@ -114,8 +114,7 @@ Public Class Application
     Public Function OpenFile(ByVal fileName As String) As Boolean
         If Not File.Exists(fileName) Then Return False
         Dim doc As New Document
-        Dim props = ReadDrawing(fileName, doc.DB.DrawingFacts)
-        doc.DB.Properties.AddRange(props)
+        ReadDrawing(fileName, doc.DB.DrawingFacts)
         s_Doc = doc
         Return True
     End Function
@@ -244,7 +243,7 @@ Public Class Document
     Public Function SaveSymb(ByVal fileName As String, ByVal basePt As Double(), ByVal flag As Boolean) As Integer
         Using w As New StreamWriter(fileName)
             For Each ent In DB.Entities
-                If DB.Selection.Contains(ent.Number) Then w.WriteLine(ent.Moved(-basePt(0), -basePt(1)).Save())
+                If DB.Selection.Contains(ent.Number) Then w.WriteLine(ent.Placed(1, 0, -basePt(0), -basePt(1)).Save())
             Next
         End Using
         Return 1
@@ -255,7 +254,6 @@ Public Class DataBase
     Public ReadOnly Property Entities As New List(Of Entity)
     Friend ReadOnly Selection As New List(Of Integer)
     Friend ReadOnly DrawingFacts As New Dictionary(Of String, String)
-    Friend ReadOnly Properties As New List(Of KeyValuePair(Of String, String))
     Friend Scale As Double = 1
     Private Shared s_Next As Integer = 1
     Private m_Def As New Defaults
@@ -528,10 +526,6 @@ Public Class Entity
             pts(i) = Points(i)
         Next
         Return 1
-    End Function
-
-    Friend Function Moved(ByVal dx As Double, ByVal dy As Double) As Entity
-        Return Placed(1, 0, dx, dy)
     End Function
 
     ''' <summary>
