@@ -76,6 +76,15 @@ Public Class BaloonExPlacementTests
     End Sub
 
     <Fact>
+    Public Sub SequenceNumbersNeedNoTextStart()
+        Using s As New Session("[Baloon]" & vbCrLf & "MODE=1" & vbCrLf & "Array=1,5,1,2,0,,1,0,," & vbCrLf, "20 0" & vbLf & "0 0" & vbLf)
+            s.Start(New BaloonEx.fmMain).btn_ok.PerformClick()
+
+            Assert.Equal("TEXT (0,0) ""05"" color=1", s.Lines()(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SequenceLettersAdvanceByTheStep()
         Using s As New Session("[Baloon]" & vbCrLf & "MODE=1" & vbCrLf & "Array=0,1,1,0,0,A1y,2,0,," & vbCrLf, "20 0" & vbLf & "0 0" & vbLf & "30 0" & vbLf & "10 0" & vbLf)
             s.Start(New BaloonEx.fmMain).btn_ok.PerformClick()

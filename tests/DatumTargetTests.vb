@@ -61,6 +61,15 @@ Public Class DatumTargetPlacementTests
     End Sub
 
     <Fact>
+    Public Sub NumberedTiersNeedNoTextStart()
+        Using s As New Session("[2BAL]" & vbCrLf & "Bal2T=1,8,2,3,0,,1,1,No.," & vbCrLf & "Bal2U=1,1,1,0,0,,1,0,," & vbCrLf, "20 0" & vbLf & "0 0" & vbLf)
+            s.Start(New DatumTarget.fmMain).btn_ok.PerformClick()
+
+            Assert.Equal({"TEXT (0,2.5) ""No.008"" color=1", "TEXT (0,-2.5) ""1"" color=1"}, s.Lines().Where(Function(l) l.StartsWith("TEXT")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BlockLeavesOneSymbolPerTargetAndNoFile()
         Using s As New Session(Settings & "ChSymb=1" & vbCrLf, TwoTargets)
             Dim frm = s.Start(New DatumTarget.fmMain)

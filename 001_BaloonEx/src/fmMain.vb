@@ -299,7 +299,8 @@ Public Class fmMain
             SeqModeA = SeqModeA Mod 26
 
             '連続文字列が文字かチェック
-            Valnum = Asc(FStr.Substring(FStr.Length - 1, 1))
+            ' An empty text start has no last letter: Valnum stays 0, so no letter runs.
+            If FStr <> "" Then Valnum = Asc(FStr.Substring(FStr.Length - 1, 1))
             Singo = False
             ' Valnum is rebased in place, so each later test sees the rebased value. An ASCII
             ' upper-case letter becomes 0 to 25 here and so no longer matches the 97 to 122 test

@@ -490,9 +490,9 @@ Public Class fmMain
             ' Only the step's remainder by 26 matters, so a step of 27 advances one letter, the
             ' same as a step of 1.
             LT = LT Mod 26
-            ' syMoji must not be empty, because Substring with a start of -1 throws. Only the last
-            ' character can become the running letter.
-            Ton = Asc(syMoji.Substring(syMoji.Length - 1, 1))
+            ' Only the last character can become the running letter. An empty syMoji has none, so
+            ' Ton stays 0 and no letter runs.
+            If syMoji <> "" Then Ton = Asc(syMoji.Substring(syMoji.Length - 1, 1))
             aZF = False
             If Ton >= 65 And Ton <= 90 Then
                 Ton = Ton - 65
@@ -543,7 +543,7 @@ Public Class fmMain
             bPre = SplitArray(8)
             bPost = SplitArray(9)
             LU = LU Mod 26
-            jMoji = Asc(scMoji.Substring(scMoji.Length - 1, 1))
+            If scMoji <> "" Then jMoji = Asc(scMoji.Substring(scMoji.Length - 1, 1))
             bZF = False
             If jMoji >= 65 And jMoji <= 90 Then
                 jMoji = jMoji - 65
