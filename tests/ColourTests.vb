@@ -81,6 +81,8 @@ Public Class ColourTests
             Assert.Equal("12", dlg.TX1.Text)
             Assert.Equal(dlg.GET_COLOR2(12), dlg.N_COLOR.BackColor)
             Assert.Equal(Color.FromArgb(255, 0, 0).ToArgb(), dlg.C10.BackColor.ToArgb())
+            Assert.Equal({Color.FromArgb(66, 76, 38).ToArgb(), Color.FromArgb(153, 0, 153).ToArgb(), Color.FromArgb(153, 76, 133).ToArgb()},
+                         {dlg.C69.BackColor.ToArgb(), dlg.C214.BackColor.ToArgb(), dlg.C225.BackColor.ToArgb()})
             Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), dlg.C256.BackColor.ToArgb())
             Assert.Equal(Color.White.ToArgb(), dlg.C257.BackColor.ToArgb())
 
@@ -95,6 +97,7 @@ Public Class ColourTests
 
             dlg.TX1.Text = "30"
             Assert.Equal(dlg.C30.BackColor, dlg.N_COLOR.BackColor)
+            dlg.TX1.Text = ""
             dlg.TX1.Text = "x"
             dlg.TX1.Text = "264"
             Assert.Equal(dlg.C30.BackColor, dlg.N_COLOR.BackColor)

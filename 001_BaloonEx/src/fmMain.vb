@@ -1103,7 +1103,7 @@ exitcase:
             Case 35
                 Return Color.FromArgb(153, 114, 76)
             Case 36
-                Return Color.FromArgb(123, 67, 0)
+                Return Color.FromArgb(127, 63, 0)
             Case 37
                 Return Color.FromArgb(127, 95, 63)
             Case 38
@@ -1151,7 +1151,7 @@ exitcase:
             Case 58
                 Return Color.FromArgb(76, 76, 0)
             Case 59
-                Return Color.FromArgb(76, 76, 39)
+                Return Color.FromArgb(76, 76, 38)
 
             Case 60
                 Return Color.FromArgb(191, 255, 0)      '黄色っぽい緑
@@ -1172,7 +1172,7 @@ exitcase:
             Case 68
                 Return Color.FromArgb(57, 76, 0)
             Case 69
-                Return Color.FromArgb(66, 76, 19)
+                Return Color.FromArgb(66, 76, 38)
 
             Case 70
                 Return Color.FromArgb(127, 255, 0)      '緑系の緑
@@ -1406,7 +1406,7 @@ exitcase:
                 Return Color.FromArgb(38, 38, 76)
 
             Case 180
-                Return Color.FromArgb(60, 0, 255)      '緑っぽい青
+                Return Color.FromArgb(63, 0, 255)      '緑っぽい青
             Case 181
                 Return Color.FromArgb(159, 127, 255)
             Case 182
@@ -1477,7 +1477,7 @@ exitcase:
             Case 213
                 Return Color.FromArgb(204, 102, 204)
             Case 214
-                Return Color.FromArgb(153, 0, 105)
+                Return Color.FromArgb(153, 0, 153)
             Case 215
                 Return Color.FromArgb(153, 76, 153)
             Case 216
@@ -1500,7 +1500,7 @@ exitcase:
             Case 224
                 Return Color.FromArgb(153, 0, 114)
             Case 225
-                Return Color.FromArgb(153, 76, 113)
+                Return Color.FromArgb(153, 76, 133)
             Case 226
                 Return Color.FromArgb(127, 0, 95)
             Case 227
@@ -1586,7 +1586,7 @@ exitcase:
                 If (MdMain.BW_MODE = False) Then
                     Return Color.FromArgb(255, 255, 255)      '白灰色
                 Else
-                    Return Color.FromArgb(179, 179, 179)      '白灰色
+                    Return Color.FromArgb(229, 229, 229)      '白灰色
                 End If
             Case 256
                 Dim strC As String

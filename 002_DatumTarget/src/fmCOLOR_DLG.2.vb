@@ -106,7 +106,7 @@ Partial Public Class fmCOLOR_DLG
             Case 35 'ORANGE-3
                 Return Color.FromArgb(153, 114, 76)
             Case 36 'ORANGE4
-                Return Color.FromArgb(123, 67, 0)
+                Return Color.FromArgb(127, 63, 0)
             Case 37 'ORANGE-4
                 Return Color.FromArgb(127, 95, 63)
             Case 38 'ORANGE5
@@ -154,7 +154,7 @@ Partial Public Class fmCOLOR_DLG
             Case 58 'YELLOW5
                 Return Color.FromArgb(76, 76, 0)
             Case 59 'YELLOW-5
-                Return Color.FromArgb(76, 76, 39)
+                Return Color.FromArgb(76, 76, 38)
 
             Case 60 'YELLOWGREEN1
                 Return Color.FromArgb(191, 255, 0)
@@ -175,7 +175,7 @@ Partial Public Class fmCOLOR_DLG
             Case 68 'YELLOWGREEN5
                 Return Color.FromArgb(57, 76, 0)
             Case 69 'YELLOWGREEN-5
-                Return Color.FromArgb(66, 76, 19)
+                Return Color.FromArgb(66, 76, 38)
 
             Case 70 'GREEN1
                 Return Color.FromArgb(127, 255, 0)
@@ -409,13 +409,13 @@ Partial Public Class fmCOLOR_DLG
                 Return Color.FromArgb(38, 38, 76)
 
             Case 180 'BLUEPURPLE1
-                Return Color.FromArgb(60, 0, 255)
+                Return Color.FromArgb(63, 0, 255)
             Case 181 'BLUEPURPLE-1
                 Return Color.FromArgb(159, 127, 255)
             Case 182 'BLUEPURPLE2
                 Return Color.FromArgb(51, 0, 204)
             Case 183 'BLUEPURPLE-2
-                Return Color.FromArgb(127, 101, 204)
+                Return Color.FromArgb(127, 102, 204)
             Case 184 'BLUEPURPLE3
                 Return Color.FromArgb(38, 0, 153)
             Case 185 'BLUEPURPLE-3
@@ -485,7 +485,7 @@ Partial Public Class fmCOLOR_DLG
             Case 213
                 Return Color.FromArgb(204, 102, 204)
             Case 214
-                Return Color.FromArgb(153, 0, 105)
+                Return Color.FromArgb(153, 0, 153)
             Case 215
                 Return Color.FromArgb(153, 76, 153)
             Case 216
@@ -508,7 +508,7 @@ Partial Public Class fmCOLOR_DLG
             Case 224
                 Return Color.FromArgb(153, 0, 114)
             Case 225
-                Return Color.FromArgb(153, 76, 113)
+                Return Color.FromArgb(153, 76, 133)
             Case 226
                 Return Color.FromArgb(127, 0, 95)
             Case 227
@@ -604,7 +604,7 @@ Partial Public Class fmCOLOR_DLG
                 If BW_MODE = False Then
                     Return Color.FromArgb(255, 255, 255)
                 Else
-                    Return Color.FromArgb(179, 179, 179)
+                    Return Color.FromArgb(229, 229, 229)
                 End If
 
             ' Cases 256 to 263 differ only in the key name. A change to the parsing or the

@@ -121,7 +121,7 @@ Partial Public Class fmCOLOR_DLG
             Case 35
                 GET_COLOR2 = System.Drawing.Color.FromArgb(153, 114, 76)
             Case 36
-                GET_COLOR2 = System.Drawing.Color.FromArgb(123, 67, 0)
+                GET_COLOR2 = System.Drawing.Color.FromArgb(127, 63, 0)
             Case 37
                 GET_COLOR2 = System.Drawing.Color.FromArgb(127, 95, 63)
             Case 38
@@ -169,7 +169,7 @@ Partial Public Class fmCOLOR_DLG
             Case 58
                 GET_COLOR2 = System.Drawing.Color.FromArgb(76, 76, 0)
             Case 59
-                GET_COLOR2 = System.Drawing.Color.FromArgb(76, 76, 39)
+                GET_COLOR2 = System.Drawing.Color.FromArgb(76, 76, 38)
 
             Case 60
                 GET_COLOR2 = System.Drawing.Color.FromArgb(191, 255, 0)     '黄緑
@@ -190,7 +190,7 @@ Partial Public Class fmCOLOR_DLG
             Case 68
                 GET_COLOR2 = System.Drawing.Color.FromArgb(57, 76, 0)
             Case 69
-                GET_COLOR2 = System.Drawing.Color.FromArgb(66, 76, 19)
+                GET_COLOR2 = System.Drawing.Color.FromArgb(66, 76, 38)
 
             Case 70
                 GET_COLOR2 = System.Drawing.Color.FromArgb(127, 255, 0)     'ｳﾞｪﾙﾄﾞ
@@ -428,7 +428,7 @@ Partial Public Class fmCOLOR_DLG
                 GET_COLOR2 = System.Drawing.Color.FromArgb(38, 38, 76)
 
             Case 180
-                GET_COLOR2 = System.Drawing.Color.FromArgb(60, 0, 255)      '青
+                GET_COLOR2 = System.Drawing.Color.FromArgb(63, 0, 255)      '青
             Case 181
                 GET_COLOR2 = System.Drawing.Color.FromArgb(159, 127, 255)
             Case 182
@@ -499,7 +499,7 @@ Partial Public Class fmCOLOR_DLG
             Case 213
                 GET_COLOR2 = System.Drawing.Color.FromArgb(204, 102, 204)
             Case 214
-                GET_COLOR2 = System.Drawing.Color.FromArgb(153, 0, 105)
+                GET_COLOR2 = System.Drawing.Color.FromArgb(153, 0, 153)
             Case 215
                 GET_COLOR2 = System.Drawing.Color.FromArgb(153, 76, 153)
             Case 216
@@ -522,7 +522,7 @@ Partial Public Class fmCOLOR_DLG
             Case 224
                 GET_COLOR2 = System.Drawing.Color.FromArgb(153, 0, 114)
             Case 225
-                GET_COLOR2 = System.Drawing.Color.FromArgb(153, 76, 113)
+                GET_COLOR2 = System.Drawing.Color.FromArgb(153, 76, 133)
             Case 226
                 GET_COLOR2 = System.Drawing.Color.FromArgb(127, 0, 95)
             Case 227
@@ -576,7 +576,7 @@ Partial Public Class fmCOLOR_DLG
 
             ' Cases 250 to 255 form a grey ramp. In normal mode the levels are 51, 91, 132, 173,
             ' 214 and 255, about 41 apart, so 255 is pure white. In BW_MODE they become 0, 45, 91,
-            ' 137, 183 and 179.
+            ' 137, 183 and 229.
             Case 250
                 If BW_MODE = False Then
                     GET_COLOR2 = System.Drawing.Color.FromArgb(51, 51, 51)
@@ -607,14 +607,14 @@ Partial Public Class fmCOLOR_DLG
                 Else
                     GET_COLOR2 = System.Drawing.Color.FromArgb(183, 183, 183)
                 End If
-            ' In BW_MODE this returns grey 179, not black like case 1 and the fallbacks, and it
+            ' In BW_MODE this returns grey 229, not black like case 1 and the fallbacks, and it
             ' differs from the named Color.White used for case 1 in normal mode.
             Case 255
 
                 If BW_MODE = False Then
                     GET_COLOR2 = System.Drawing.Color.FromArgb(255, 255, 255)
                 Else
-                    GET_COLOR2 = System.Drawing.Color.FromArgb(179, 179, 179)
+                    GET_COLOR2 = System.Drawing.Color.FromArgb(229, 229, 229)
                 End If
 
 

@@ -584,11 +584,13 @@ Partial Public Class fmCOLOR_DLG
     ''' <summary>
     ''' TextChanged fires on every keystroke, on paste, on clearing the box, and when code assigns
     ''' TX1.Text. Partial input is therefore checked as it is typed. For example, typing 300 accepts
-    ''' and previews 3, then 30, and only rejects 300. Deleting all the text gives an empty string
-    ''' that CInt cannot convert, so the error message appears then as well.
+    ''' and previews 3, then 30, and only rejects 300. An empty box is left alone while the user
+    ''' types a new number; Button1 still rejects it.
     ''' </summary>
     Private Sub TX1_TextChanged(sender As System.Object, e As System.EventArgs) Handles TX1.TextChanged
         Dim n As Integer
+
+        If TX1.Text = "" Then Exit Sub
 
         ' The conversion is wrapped because CInt on a string throws rather than returning a
         ' failure value.

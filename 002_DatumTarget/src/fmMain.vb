@@ -1270,7 +1270,7 @@ Public Class fmMain
                 Ret = System.Drawing.Color.FromArgb(153, 114, 76)
 
             Case 36
-                Ret = System.Drawing.Color.FromArgb(123, 67, 0)
+                Ret = System.Drawing.Color.FromArgb(127, 63, 0)
 
             Case 37
                 Ret = System.Drawing.Color.FromArgb(127, 95, 63)
@@ -1339,7 +1339,7 @@ Public Class fmMain
                 Ret = System.Drawing.Color.FromArgb(76, 76, 0)
 
             Case 59
-                Ret = System.Drawing.Color.FromArgb(76, 76, 39)
+                Ret = System.Drawing.Color.FromArgb(76, 76, 38)
 
             Case 60
                 Ret = System.Drawing.Color.FromArgb(191, 255, 0)
@@ -1369,7 +1369,7 @@ Public Class fmMain
                 Ret = System.Drawing.Color.FromArgb(57, 76, 0)
 
             Case 69
-                Ret = System.Drawing.Color.FromArgb(66, 76, 19)
+                Ret = System.Drawing.Color.FromArgb(66, 76, 38)
 
             Case 70
                 Ret = System.Drawing.Color.FromArgb(127, 255, 0)
@@ -1702,7 +1702,7 @@ Public Class fmMain
                 Ret = System.Drawing.Color.FromArgb(38, 38, 76)
 
             Case 180
-                Ret = System.Drawing.Color.FromArgb(60, 0, 255)
+                Ret = System.Drawing.Color.FromArgb(63, 0, 255)
 
             Case 181
                 Ret = System.Drawing.Color.FromArgb(159, 127, 255)
@@ -1804,7 +1804,7 @@ Public Class fmMain
                 Ret = System.Drawing.Color.FromArgb(204, 102, 204)
 
             Case 214
-                Ret = System.Drawing.Color.FromArgb(153, 0, 105)
+                Ret = System.Drawing.Color.FromArgb(153, 0, 153)
 
             Case 215
                 Ret = System.Drawing.Color.FromArgb(153, 76, 153)
@@ -1837,7 +1837,7 @@ Public Class fmMain
                 Ret = System.Drawing.Color.FromArgb(153, 0, 114)
 
             Case 225
-                Ret = System.Drawing.Color.FromArgb(153, 76, 113)
+                Ret = System.Drawing.Color.FromArgb(153, 76, 133)
 
             Case 226
                 Ret = System.Drawing.Color.FromArgb(127, 0, 95)
@@ -1950,7 +1950,7 @@ Public Class fmMain
                 If BW_MODE = False Then
                     Ret = System.Drawing.Color.FromArgb(255, 255, 255)
                 Else
-                    Ret = System.Drawing.Color.FromArgb(179, 179, 179)
+                    Ret = System.Drawing.Color.FromArgb(229, 229, 229)
                 End If
 
             Case 256
