@@ -764,9 +764,8 @@ exitcase:
                     InstallRegistry = Registry.CurrentUser.OpenSubKey("Software\Sybelix\Spirit\2011\General", _
                         False)
                     If (InstallRegistry Is Nothing) Then
-                        ' The function's return type is String, so False comes back as the text
-                        ' "False", and callers use that text as the INI file name.
-                        Return False
+                        ' No path: the INI calls then read their defaults and write nothing.
+                        Return ""
                     End If
                 End If
             End If
@@ -776,7 +775,8 @@ exitcase:
         RpSysPath = CStr(InstallRegistry.GetValue("StylePath"))   '文字列の方法でないとエラーになる
 
         If (RpSysPath Is Nothing) Then
-            Return False
+            InstallRegistry.Close()
+            Return ""
         End If
 
         InstallRegistry.Close()
@@ -864,7 +864,9 @@ exitcase:
     ''' <summary>
     ''' Restores the saved settings. Each value is read into the shared 255-character buffer tmpr,
     ''' and the API's return value is the length of what it copied, so Substring(0, ret) keeps only
-    ''' the new value and drops leftovers from earlier reads.
+    ''' the new value and drops leftovers from earlier reads. The ANSI call counts that length in
+    ''' bytes, which is more than the characters of double-byte text, so the texts are also cut at the
+    ''' NUL that ends the value.
     ''' </summary>
     Private Sub fmMain_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         Dim ret As Integer
@@ -907,7 +909,7 @@ exitcase:
         Sizeno = "TEXT"
         TextNo = "4"
         ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
-        Me.BText.Text = tmpr.Substring(0, ret)   '文字列の方法でないとエラーになる
+        Me.BText.Text = Split(tmpr.Substring(0, ret), vbNullChar)(0)   '文字列の方法でないとエラーになる
 
         ' This seeds the fallback value that BSize_Leave restores on bad input.
         Msize = Me.BSize.Text
@@ -918,7 +920,7 @@ exitcase:
         ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
         ' The default string has empty bracket fields and one extra empty field at the end, which
         ' the parser never reads.
-        strArray = tmpr.Substring(0, ret)
+        strArray = Split(tmpr.Substring(0, ret), vbNullChar)(0)
 
         PolyNo = "Baloon"
         Sizeno = "ChSymb"
@@ -1923,6 +1925,7 @@ exitcase:
                 Dim br As New SolidBrush(Color.FromArgb(0, 255, 0))
                 e.Graphics.FillRectangle(br, rect)
                 e.Graphics.DrawRectangle(Pens.Black, rect)
+                br.Dispose()
             Case 3
                 e.Graphics.FillRectangle(Brushes.Yellow, rect)
                 e.Graphics.DrawRectangle(Pens.Black, rect)
@@ -2202,6 +2205,7 @@ exitcase:
                 Dim br As New SolidBrush(Color.FromArgb(0, 255, 0))
                 e.Graphics.FillRectangle(br, rect)
                 e.Graphics.DrawRectangle(Pens.Black, rect)
+                br.Dispose()
             Case 3
                 e.Graphics.FillRectangle(Brushes.Yellow, rect)
                 e.Graphics.DrawRectangle(Pens.Black, rect)

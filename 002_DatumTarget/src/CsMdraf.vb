@@ -61,6 +61,7 @@ Public Class CsMdraf
         ExecPath = reg.GetValue("ExecPath")
 
         If ExecPath Is Nothing Then
+            reg.Close()
             Return False
         End If
         reg.Close()
@@ -256,6 +257,7 @@ Public Class CsMdraf
         'プロパティーの一覧を取得
         If ReturnValue <> 1 Then
             ' On failure, every ByRef output keeps the caller's value.
+            Call Runtime.InteropServices.Marshal.ReleaseComObject(MDrafApp)
             Return False
         End If
         p_count = FilePropArray.GetCount()

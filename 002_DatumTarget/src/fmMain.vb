@@ -310,7 +310,7 @@ Public Class fmMain
         MyDistance = D
         Return MyDistance
     End Function
-    Public Sub CalcPolor(ByVal cp As Vector, ByVal ang As Double, ByVal LenG As Double, ByVal entp As Vector)
+    Public Sub CalcPolor(ByVal cp As Vector, ByVal ang As Double, ByVal LenG As Double, ByRef entp As Vector)
 
         '０度から 90度未満の場合
         If 0 <= ang And ang < PI / 2 Then
@@ -914,13 +914,14 @@ Public Class fmMain
         End If
 
         If skey Is Nothing Then
-            Return False
+            Return ""
         End If
 
         '----- StylePath の内容を読み込む -----
         RpSysPath = skey.GetValue("StylePath")
         If RpSysPath Is Nothing Then
-            Return False
+            skey.Close()
+            Return ""
         End If
         skey.Close()
 
@@ -994,7 +995,9 @@ Public Class fmMain
         Dim stValue As String
         StartPosition = FormStartPosition.CenterScreen
         ' Buffer for every read below. nSize 255 leaves room for the terminator, so at most 254
-        ' characters are returned, matching the 254-character limit on Text1 and Text2.
+        ' characters are returned, matching the 254-character limit on Text1 and Text2. The ANSI
+        ' call counts bytes, so double-byte text returns fewer characters than lngRet, and the
+        ' texts are also cut at the NUL that ends the value.
         tmpName = New String(" "c, 255)
         '上段データのオプション選択(2015/1/16 add)
         lngRet = GetPrivateProfileString("2BAL", "Opt1", "1", tmpName, 255, GetAppFile("DrawEx.ini"))
@@ -1018,12 +1021,12 @@ Public Class fmMain
         '上段文字列TEXTボックスの取得
         '残しておけば備忘録から取得した文字列を引き継ぐ
         lngRet = GetPrivateProfileString("2BAL", "TextU", "1", tmpName, 255, GetAppFile("DrawEx.ini"))
-        Text1.Text = tmpName.Substring(0, lngRet)
+        Text1.Text = Split(tmpName.Substring(0, lngRet), vbNullChar)(0)
 
         '下段文字列TEXTボックスの取得
         '残しておけば備忘録から取得した文字列を引き継ぐ
         lngRet = GetPrivateProfileString("2BAL", "TextD", "1", tmpName, 255, GetAppFile("DrawEx.ini"))
-        Text2.Text = tmpName.Substring(0, lngRet)
+        Text2.Text = Split(tmpName.Substring(0, lngRet), vbNullChar)(0)
 
         '-----------------------------------------------------------------------------------
         'マーカーSize TEXTボックスの取得（2015/1/16 add）
@@ -1039,14 +1042,14 @@ Public Class fmMain
         '残しておけばINIファイルから取得した文字列を引き継げる
         '-----------------------------------------------------------------------------------
         lngRet = GetPrivateProfileString("2BAL", "Bal2T", "1,1,1,0,0,65,1,0,,,", tmpName, 255, GetAppFile("DrawEx.ini"))
-        strArrayT = tmpName.Substring(0, lngRet)
+        strArrayT = Split(tmpName.Substring(0, lngRet), vbNullChar)(0)
 
         '-----------------------------------------------------------------------------------
         '下段条件設定の取得（2015/1/16 add）
         '残しておけばINIファイルから取得した文字列を引き継げる
         '-----------------------------------------------------------------------------------
         lngRet = GetPrivateProfileString("2BAL", "Bal2U", "1,1,1,0,0,65,1,0,,,", tmpName, 255, GetAppFile("DrawEx.ini"))
-        strArrayU = tmpName.Substring(0, lngRet)
+        strArrayU = Split(tmpName.Substring(0, lngRet), vbNullChar)(0)
 
         'ブロック化
         lngRet = GetPrivateProfileString("2BAL", "ChSymb", "0", tmpName, 255, GetAppFile("DrawEx.ini"))
@@ -2360,6 +2363,7 @@ Public Class fmMain
 
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
+                    colorG.Dispose()
                 Case 3
                     e.Graphics.FillRectangle(Brushes.Yellow, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
@@ -2675,6 +2679,7 @@ Public Class fmMain
 
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
+                    colorG.Dispose()
                 Case 3
                     e.Graphics.FillRectangle(Brushes.Yellow, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
