@@ -1957,29 +1957,29 @@ Public Class fmMain
                 End If
 
             Case 256
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
                 ' Expected format is "R G B" separated by single spaces; for example "255 128 0"
                 ' gives R 255, G 128, B 0. Fields beyond the third are ignored. An empty value
                 ' returns white, or black in BW_MODE. Fewer than three fields, non-numeric text,
                 ' or a component outside 0 to 255 lands in the Catch.
-                qWord = MdMain.GetINIString("UserColor", "Color1", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                strC = MdMain.GetINIString("UserColor", "Color1", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -1994,25 +1994,25 @@ Public Class fmMain
                 End Try
 
             Case 257
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
-                qWord = MdMain.GetINIString("UserColor", "Color2", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
+                strC = MdMain.GetINIString("UserColor", "Color2", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -2024,25 +2024,25 @@ Public Class fmMain
 
                 End Try
             Case 258
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
-                qWord = MdMain.GetINIString("UserColor", "Color3", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
+                strC = MdMain.GetINIString("UserColor", "Color3", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -2054,25 +2054,25 @@ Public Class fmMain
 
                 End Try
             Case 259
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
-                qWord = MdMain.GetINIString("UserColor", "Color4", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
+                strC = MdMain.GetINIString("UserColor", "Color4", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -2084,25 +2084,25 @@ Public Class fmMain
 
                 End Try
             Case 260
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
-                qWord = MdMain.GetINIString("UserColor", "Color5", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
+                strC = MdMain.GetINIString("UserColor", "Color5", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -2114,25 +2114,25 @@ Public Class fmMain
 
                 End Try
             Case 261
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
-                qWord = MdMain.GetINIString("UserColor", "Color6", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
+                strC = MdMain.GetINIString("UserColor", "Color6", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -2144,25 +2144,25 @@ Public Class fmMain
 
                 End Try
             Case 262
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
-                qWord = MdMain.GetINIString("UserColor", "Color7", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
+                strC = MdMain.GetINIString("UserColor", "Color7", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -2174,25 +2174,25 @@ Public Class fmMain
 
                 End Try
             Case 263
-                Dim qWord As String
-                Dim Csplit() As String
-                Dim aWord As Integer
-                Dim oWord As Integer
-                Dim iWord As Integer
-                qWord = MdMain.GetINIString("UserColor", "Color8", MdMain.G_COLOR_INI, "")
-                If qWord = "" Then
+                Dim strC As String
+                Dim sRGB() As String
+                Dim oldrgbR As Integer
+                Dim oldrgbG As Integer
+                Dim oldrgbB As Integer
+                strC = MdMain.GetINIString("UserColor", "Color8", MdMain.G_COLOR_INI, "")
+                If strC = "" Then
                     If BW_MODE = False Then
                         Return System.Drawing.Color.White
                     Else
                         Return System.Drawing.Color.Black
                     End If
                 End If
-                Csplit = qWord.Split(" "c)
+                sRGB = strC.Split(" "c)
                 Try
-                    aWord = Csplit(0)
-                    oWord = Csplit(1)
-                    iWord = Csplit(2)
-                    Ret = System.Drawing.Color.FromArgb(aWord, oWord, iWord)
+                    oldrgbR = sRGB(0)
+                    oldrgbG = sRGB(1)
+                    oldrgbB = sRGB(2)
+                    Ret = System.Drawing.Color.FromArgb(oldrgbR, oldrgbG, oldrgbB)
                 Catch ex As System.Exception
 
                     If BW_MODE = False Then
@@ -2382,228 +2382,228 @@ Public Class fmMain
                     e.Graphics.FillRectangle(Brushes.Gray, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                 Case 8
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
                     ' Entries 8 to 15 show user colours Color1 to Color8, read from G_COLOR_INI on
                     ' every repaint. An absent or unreadable value shows black.
-                    qWord = MdMain.GetINIString("UserColor", "Color1", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    strC = MdMain.GetINIString("UserColor", "Color1", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 9
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color2", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color2", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 10
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color3", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color3", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 11
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color4", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color4", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 12
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color5", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color5", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 13
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color6", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color6", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 14
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color7", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color7", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 15
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color8", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color8", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
@@ -2698,226 +2698,226 @@ Public Class fmMain
                     e.Graphics.FillRectangle(Brushes.Gray, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                 Case 8
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color1", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color1", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 9
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color2", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color2", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 10
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color3", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color3", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 11
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color4", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color4", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 12
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color5", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color5", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 13
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color6", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color6", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 14
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color7", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color7", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
                 Case 15
-                    Dim qWord As String
-                    Dim Csplit() As String
-                    Dim aWord As Integer
-                    Dim oWord As Integer
-                    Dim iWord As Integer
-                    qWord = MdMain.GetINIString("UserColor", "Color8", MdMain.G_COLOR_INI, "")
-                    If qWord = "" Then
-                        aWord = 0
-                        oWord = 0
-                        iWord = 0
+                    Dim strC As String
+                    Dim sRGB() As String
+                    Dim oldrgbR As Integer
+                    Dim oldrgbG As Integer
+                    Dim oldrgbB As Integer
+                    strC = MdMain.GetINIString("UserColor", "Color8", MdMain.G_COLOR_INI, "")
+                    If strC = "" Then
+                        oldrgbR = 0
+                        oldrgbG = 0
+                        oldrgbB = 0
                     Else
-                        Csplit = qWord.Split(" "c)
+                        sRGB = strC.Split(" "c)
                         Try
-                            aWord = Csplit(0)
-                            oWord = Csplit(1)
-                            iWord = Csplit(2)
+                            oldrgbR = sRGB(0)
+                            oldrgbG = sRGB(1)
+                            oldrgbB = sRGB(2)
                         Catch ex As System.Exception
-                            aWord = 0
-                            oWord = 0
-                            iWord = 0
+                            oldrgbR = 0
+                            oldrgbG = 0
+                            oldrgbB = 0
                         End Try
                     End If
 
-                    Dim colorG As New SolidBrush(Color.FromArgb(aWord, oWord, iWord))
+                    Dim colorG As New SolidBrush(Color.FromArgb(oldrgbR, oldrgbG, oldrgbB))
                     e.Graphics.FillRectangle(colorG, colorRect)
                     e.Graphics.DrawRectangle(Pens.Black, colorRect)
                     colorG.Dispose()
