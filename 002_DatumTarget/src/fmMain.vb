@@ -369,46 +369,46 @@ Public Class fmMain
     Private Sub DrawDatum()
         ' 変数の宣言
         Dim ln_ent As Long
-        Dim dOblg As Integer     '上段連番フラグ(0が英字)
-        Dim dNumb As Boolean     '上段全角
+        Dim tNumFlag As Integer     '上段連番フラグ(0が英字)
+        Dim tWide As Boolean     '上段全角
         Dim syMoji As String     '上段文字列
         Dim tKeta As Integer     '上段連番桁数
         Dim tStart As Long       '上段連番開始数値
         Dim tStep As Long        '上段連番インクリメント
         Dim LT As Long           '上段英字送り
-        Dim bOblg As Integer     '下段連番フラグ(0が英字)
-        Dim bNumb As Boolean     '下段全角
+        Dim bNumFlag As Integer     '下段連番フラグ(0が英字)
+        Dim bWide As Boolean     '下段全角
         Dim scMoji As String     '下段文字列
         Dim bKeta As Integer     '下段連番桁数
         Dim bStart As Long       '下段連番開始数値
         Dim bStep As Long        '下段連番インクリメント
         Dim LU As Long           '下段英字送り
         Dim hn_scale As Double
-        Dim pPss(2) As Double   '点データ変数
+        Dim pCenter(2) As Double   '点データ変数
         Dim pLine() As Double
-        Dim Digit As Integer
-        Dim DigitL As Integer
+        Dim iColor As Integer
+        Dim iCount As Integer
         Dim J As Integer
-        Dim ColMo, LineStyle As Integer
-        Dim Oup As Integer
-        Dim Ret, Mak, Mae As Integer
+        Dim iPterColor, LineStyle As Integer
+        Dim iLayer As Integer
+        Dim Ret, tCode, bCode As Integer
         Dim cNowConst As Boolean
-        Dim Balpen, BalLine, Balpen2, BalCir As Integer
-        Dim Ton, jMoji As Long
+        Dim iTxtColor, iPterPen, iPen, iTxtPen As Integer
+        Dim tLetter, bLetter As Long
         Dim Sm As Double
         Dim dHalf As Double
-        Dim aCool(2) As Double
+        Dim pTip(2) As Double
         Dim myPos(2), myPos2(2) As Double
         Dim VecmyPos(2), VecmyPos2(2) As Double
         Dim VecP1, VecP2, VecMidP, pV2 As Vector
         Dim LenG, ang As Double
-        Dim GetpntLine() As String
-        Dim SplitArray() As String
+        Dim SplitArrayT() As String
+        Dim SplitArrayU() As String
         Dim M_Data As String
         '
         Dim bTop As Boolean   '上段選択チェックボックスの状態をbool値で取得
         Dim bLow As Boolean   '下段選択チェックボックスの状態をbool値で取得
-        Dim psMold As Double   ' マーカーサイズ
+        Dim dMarkSize As Double   ' マーカーサイズ
 
         Dim tStr As String '上TEXT文字列
         Dim aZF As Boolean 'TEXTに英字があった場合 True
@@ -466,7 +466,7 @@ Public Class fmMain
 
         ' Implicit string-to-Double conversion. This relies on MakrSize_Leave having kept the text
         ' numeric; otherwise this line throws.
-        psMold = MakrSize.Text 'マーカーサイズを Double型に取得
+        dMarkSize = MakrSize.Text 'マーカーサイズを Double型に取得
 
         syMoji = ""
         tPre = ""
@@ -474,50 +474,50 @@ Public Class fmMain
 
         If bTop Then
             '上段連番設定の読み込み
-            GetpntLine = strArrayT.Split(","c)
+            SplitArrayT = strArrayT.Split(","c)
             ' Field order is fixed by the layout of strArrayT. Fields 4 and 7 pass through CInt
             ' into Booleans, so any non-zero number means True.
-            dOblg = CInt(GetpntLine(0))
-            tStart = CInt(GetpntLine(1))
-            tStep = CInt(GetpntLine(2))
-            tKeta = CInt(GetpntLine(3))
-            dNumb = CInt(GetpntLine(4))
-            syMoji = GetpntLine(5)
-            LT = CInt(GetpntLine(6))
-            tBracket = CInt(GetpntLine(7))
-            tPre = GetpntLine(8)
-            tPost = GetpntLine(9)
+            tNumFlag = CInt(SplitArrayT(0))
+            tStart = CInt(SplitArrayT(1))
+            tStep = CInt(SplitArrayT(2))
+            tKeta = CInt(SplitArrayT(3))
+            tWide = CInt(SplitArrayT(4))
+            syMoji = SplitArrayT(5)
+            LT = CInt(SplitArrayT(6))
+            tBracket = CInt(SplitArrayT(7))
+            tPre = SplitArrayT(8)
+            tPost = SplitArrayT(9)
             ' Only the step's remainder by 26 matters, so a step of 27 advances one letter, the
             ' same as a step of 1.
             LT = LT Mod 26
             ' Only the last character can become the running letter. An empty syMoji has none, so
-            ' Ton stays 0 and no letter runs.
-            If syMoji <> "" Then Ton = Asc(syMoji.Substring(syMoji.Length - 1, 1))
+            ' tLetter stays 0 and no letter runs.
+            If syMoji <> "" Then tLetter = Asc(syMoji.Substring(syMoji.Length - 1, 1))
             aZF = False
-            If Ton >= 65 And Ton <= 90 Then
-                Ton = Ton - 65
-                Mak = 65
+            If tLetter >= 65 And tLetter <= 90 Then
+                tLetter = tLetter - 65
+                tCode = 65
                 aZF = True
             End If
-            ' After a match above, Ton is 0 to 25, which is below 97, so this test cannot match a
+            ' After a match above, tLetter is 0 to 25, which is below 97, so this test cannot match a
             ' second time.
-            If Ton >= 97 And Ton <= 122 Then
-                Ton = Ton - 97
-                Mak = 97
+            If tLetter >= 97 And tLetter <= 122 Then
+                tLetter = tLetter - 97
+                tCode = 97
                 aZF = True
             End If
-            If Ton >= Asc("ａ") And Ton <= Asc("ｚ") Then
-                Ton = Ton - Asc("ａ")
-                Mak = Asc("ａ")
+            If tLetter >= Asc("ａ") And tLetter <= Asc("ｚ") Then
+                tLetter = tLetter - Asc("ａ")
+                tCode = Asc("ａ")
                 aZF = True
             End If
-            If Ton >= Asc("Ａ") And Ton <= Asc("Ｚ") Then
-                Ton = Ton - Asc("Ａ")
-                Mak = Asc("Ａ")
+            If tLetter >= Asc("Ａ") And tLetter <= Asc("Ｚ") Then
+                tLetter = tLetter - Asc("Ａ")
+                tCode = Asc("Ａ")
                 aZF = True
             End If
             If aZF = True Then
-                ' The trailing letter is removed here and rebuilt on every pass from Mak plus an
+                ' The trailing letter is removed here and rebuilt on every pass from tCode plus an
                 ' offset, so the text before it stays fixed. Example: text "A1B" with letter step
                 ' 1 gives A1B, A1C, ... A1Z, then A1A.
                 syMoji = syMoji.Substring(0, syMoji.Length - 1)
@@ -531,38 +531,38 @@ Public Class fmMain
         ' Lower tier, with the same field layout and letter rules as the upper tier.
         If bLow Then
             '下段連番設定の読み込み
-            SplitArray = strArrayU.Split(","c)
-            bOblg = CInt(SplitArray(0))
-            bStart = CInt(SplitArray(1))
-            bStep = CInt(SplitArray(2))
-            bKeta = CInt(SplitArray(3))
-            bNumb = CInt(SplitArray(4))
-            scMoji = SplitArray(5)
-            LU = CInt(SplitArray(6))
-            bBracket = CInt(SplitArray(7))
-            bPre = SplitArray(8)
-            bPost = SplitArray(9)
+            SplitArrayU = strArrayU.Split(","c)
+            bNumFlag = CInt(SplitArrayU(0))
+            bStart = CInt(SplitArrayU(1))
+            bStep = CInt(SplitArrayU(2))
+            bKeta = CInt(SplitArrayU(3))
+            bWide = CInt(SplitArrayU(4))
+            scMoji = SplitArrayU(5)
+            LU = CInt(SplitArrayU(6))
+            bBracket = CInt(SplitArrayU(7))
+            bPre = SplitArrayU(8)
+            bPost = SplitArrayU(9)
             LU = LU Mod 26
-            If scMoji <> "" Then jMoji = Asc(scMoji.Substring(scMoji.Length - 1, 1))
+            If scMoji <> "" Then bLetter = Asc(scMoji.Substring(scMoji.Length - 1, 1))
             bZF = False
-            If jMoji >= 65 And jMoji <= 90 Then
-                jMoji = jMoji - 65
-                Mae = 65
+            If bLetter >= 65 And bLetter <= 90 Then
+                bLetter = bLetter - 65
+                bCode = 65
                 bZF = True
             End If
-            If jMoji >= 97 And jMoji <= 122 Then
-                jMoji = jMoji - 97
-                Mae = 97
+            If bLetter >= 97 And bLetter <= 122 Then
+                bLetter = bLetter - 97
+                bCode = 97
                 bZF = True
             End If
-            If jMoji >= Asc("ａ") And jMoji <= Asc("ｚ") Then
-                jMoji = jMoji - Asc("ａ")
-                Mae = Asc("ａ")
+            If bLetter >= Asc("ａ") And bLetter <= Asc("ｚ") Then
+                bLetter = bLetter - Asc("ａ")
+                bCode = Asc("ａ")
                 bZF = True
             End If
-            If jMoji >= Asc("Ａ") And jMoji <= Asc("Ｚ") Then
-                jMoji = jMoji - Asc("Ａ")
-                Mae = Asc("Ａ")
+            If bLetter >= Asc("Ａ") And bLetter <= Asc("Ｚ") Then
+                bLetter = bLetter - Asc("Ａ")
+                bCode = Asc("Ａ")
                 bZF = True
             End If
             If bZF = True Then
@@ -586,21 +586,21 @@ Public Class fmMain
         End If
 
         '-----------------------------------------------------------------------
-        DigitL = 0
+        iCount = 0
         ' Saves the drawing defaults, and PopDefStat below restores them. Every way out of the
         ' loop passes through that pop, so any new early exit after this line must also reach it.
         Ret = DbObj.PushDefStat
         ' These values are read once and written back at the top of each pass, because each pass
         ' changes DefPen and DefLineStyle.
-        Oup = DbObj.DefLayer
-        Digit = DbObj.DefColor
+        iLayer = DbObj.DefLayer
+        iColor = DbObj.DefColor
         LineStyle = DbObj.DefLineStyle
-        Balpen2 = DbObj.DefPen
+        iPen = DbObj.DefPen
         cNowConst = DbObj.DefConst
-        ColMo = DbObj.DefPterColor
-        BalLine = DbObj.DefPterPen
-        Balpen = DbObj.DefPTxtColor
-        BalCir = DbObj.DefPTxtPen
+        iPterColor = DbObj.DefPterColor
+        iPterPen = DbObj.DefPterPen
+        iTxtColor = DbObj.DefPTxtColor
+        iTxtPen = DbObj.DefPTxtPen
 
 
         ' Marker sizes are divided by this scale. Example: size 10 at scale 2 gives a circle
@@ -608,20 +608,20 @@ Public Class fmMain
         Sm = DbObj.GetEnvPscale()
         Ret = DbObj.SetDefSTRota(0)
 
-        ' Places one symbol per pass. DigitL is the zero-based count of symbols already placed and
+        ' Places one symbol per pass. iCount is the zero-based count of symbols already placed and
         ' drives the numbering of both tiers.
         Do
             ' 初期化値の設定
-            DbObj.DefLayer = Oup
+            DbObj.DefLayer = iLayer
             DbObj.DefLineStyle = LineStyle
-            DbObj.DefPen = Balpen2
+            DbObj.DefPen = iPen
             DbObj.DefConst = cNowConst
 
             If bTop Then
 
-                If dOblg <> 0 Then '上段が連番なら
+                If tNumFlag <> 0 Then '上段が連番なら
                     '2015/1/19 add 桁設定
-                    tStr = Trim(Str(tStart + DigitL * tStep))
+                    tStr = Trim(Str(tStart + iCount * tStep))
 
                     ' Runs zero times when the number already has tKeta or more digits, so long
                     ' numbers are never cut.
@@ -629,7 +629,7 @@ Public Class fmMain
                         tStr = "0" & tStr
                     Next
 
-                    If dNumb = True Then
+                    If tWide = True Then
                         ' Full-width conversion comes after zero padding, so the pad zeros are
                         ' widened too.
                         tStr = StrConv(tStr, VbStrConv.Wide)
@@ -640,11 +640,11 @@ Public Class fmMain
 
                     tStr = ""
                     If aZF = True Then
-                        ' Example with Mak 65, Ton 1 and LT 1: pass 0 gives Chr(66), and pass 25
+                        ' Example with tCode 65, tLetter 1 and LT 1: pass 0 gives Chr(66), and pass 25
                         ' gives (1 + 25) Mod 26 = 0, so Chr(65) wraps back to the first letter. If
                         ' the text had no trailing letter, only syMoji is written and it repeats
                         ' on every pass.
-                        tStr = Chr(Mak + (Ton + DigitL * LT) Mod 26)
+                        tStr = Chr(tCode + (tLetter + iCount * LT) Mod 26)
                     End If
                     tStr = syMoji & tStr
                 End If
@@ -659,15 +659,15 @@ Public Class fmMain
 
             If bLow Then
 
-                If bOblg <> 0 Then '下段が連番なら
+                If bNumFlag <> 0 Then '下段が連番なら
                     '2015/1/19 add 桁設定
-                    bStr = Trim(Str(bStart + DigitL * bStep))
+                    bStr = Trim(Str(bStart + iCount * bStep))
                     For J = 1 To bKeta - Len(bStr)
                         bStr = "0" & bStr
                     Next
 
 
-                    If bNumb = True Then
+                    If bWide = True Then
                         bStr = StrConv(bStr, VbStrConv.Wide)
                     End If
 
@@ -676,7 +676,7 @@ Public Class fmMain
 
                     bStr = ""
                     If bZF = True Then
-                        bStr = Chr(Mae + (jMoji + DigitL * LU) Mod 26)
+                        bStr = Chr(bCode + (bLetter + iCount * LU) Mod 26)
                     End If
                     bStr = scMoji & bStr
                 End If
@@ -690,16 +690,16 @@ Public Class fmMain
 
             ' 図形の作成
             WisemanSetStber("始点を指示", "バルーンの始点を指示してください", "データムターゲット", "データムターゲット")
-            ' Any return other than 1 ends the loop, including a cancelled pick, and leaves DigitL
+            ' Any return other than 1 ends the loop, including a cancelled pick, and leaves iCount
             ' unchanged.
-            Ret = DocObj.OpGetPoint(aCool(0), aCool(1))
+            Ret = DocObj.OpGetPoint(pTip(0), pTip(1))
             If Ret <> 1 Then
                 Exit Do
             End If
             WisemanSetStber("配置点を指示", "バルーンの配置点を指示してください", "データムターゲット", "データムターゲット")
             ' Rubber band from the first pick. The second pick becomes the circle centre and the
             ' text anchor.
-            Ret = DocObj.OpGetRubber(aCool(0), aCool(1), pPss(0), pPss(1))
+            Ret = DocObj.OpGetRubber(pTip(0), pTip(1), pCenter(0), pCenter(1))
 
             If Ret <> 1 Then
                 Exit Do
@@ -709,29 +709,29 @@ Public Class fmMain
             'データの入力を行うタイミング/ここでやる
             DbObj.SetUndoMode(1)
             'バルーン作成１
-            DbObj.DefPen = BalCir
+            DbObj.DefPen = iTxtPen
             ' Only the first four entries are filled: the tip and the end of the leader.
             ReDim pLine(10)
             hn_scale = DbObj.GetEnvPscale()
             ' VecP1 holds the second pick, which is the circle centre. VecP2 holds the first pick,
             ' which is the leader tip.
-            VecP1.x = pPss(0) '始点
-            VecP1.y = pPss(1) '始点
-            VecP2.x = aCool(0) '終点
-            VecP2.y = aCool(1) '終点
+            VecP1.x = pCenter(0) '始点
+            VecP1.y = pCenter(1) '始点
+            VecP2.x = pTip(0) '終点
+            VecP2.y = pTip(1) '終点
 
-            ang = Getangle(pPss(0), pPss(1), aCool(0), aCool(1))
-            LenG = GetDistance(pPss(0), pPss(1), aCool(0), aCool(1))
+            ang = Getangle(pCenter(0), pCenter(1), pTip(0), pTip(1))
+            LenG = GetDistance(pCenter(0), pCenter(1), pTip(0), pTip(1))
 
             ' pV2 lies dHalf, the circle's radius, from the centre towards the tip, so the leader
             ' runs from the tip to the circle. Example: centre (0,0), tip (10,0), size 4 and scale 1
             ' give dHalf 2, ratio 0.2 and pV2 (2,0), so the leader runs from (10,0) to (2,0).
-            dHalf = psMold / 2 / hn_scale
+            dHalf = dMarkSize / 2 / hn_scale
             VecMidP = mdsVclcSubVec(VecP2, VecP1)
             VecMidP = mdsVclcMulVec(dHalf / LenG, VecMidP)
             pV2 = mdsVclcAddVec(VecMidP, VecP1)
-            pLine(0) = aCool(0)
-            pLine(1) = aCool(1)
+            pLine(0) = pTip(0)
+            pLine(1) = pTip(1)
             pLine(2) = pV2.x
             pLine(3) = pV2.y
             ' The leader colour is applied through DefPterColorEx, and the previous value is put
@@ -746,13 +746,13 @@ Public Class fmMain
             DbObj.DefPterColorEx = iColorEx
 
             ' 文字位置の設定
-            myPos(0) = pPss(0)
+            myPos(0) = pCenter(0)
             ' The upper text sits a quarter of the marker size above the centre and the lower text
             ' the same distance below. Example: size 8 at scale 1 puts the texts at y + 2 and y -
             ' 2, the divider from x - 4 to x + 4, and the radius at 4.
-            myPos(1) = pPss(1) + (psMold / 4 / Sm)
-            myPos2(0) = pPss(0)
-            myPos2(1) = pPss(1) - (psMold / 4 / Sm)
+            myPos(1) = pCenter(1) + (dMarkSize / 4 / Sm)
+            myPos2(0) = pCenter(0)
+            myPos2(1) = pCenter(1) - (dMarkSize / 4 / Sm)
 
             Ret = DbObj.SetDefJust(5)
             DbObj.SetUndoMode(0)
@@ -773,14 +773,14 @@ Public Class fmMain
             DbObj.DefColorEx = iColorEx
 
             'バルーン作成３
-            VecmyPos(0) = pPss(0) + (psMold / 2 / Sm)
-            VecmyPos(1) = pPss(1)
-            VecmyPos2(0) = pPss(0) - (psMold / 2 / Sm)
-            VecmyPos2(1) = pPss(1)
+            VecmyPos(0) = pCenter(0) + (dMarkSize / 2 / Sm)
+            VecmyPos(1) = pCenter(1)
+            VecmyPos2(0) = pCenter(0) - (dMarkSize / 2 / Sm)
+            VecmyPos2(1) = pCenter(1)
 
-            ' The divider and circle share pen BalLine and the leader colour. The leader itself
-            ' used pen BalCir, set at the start of the pass.
-            DbObj.DefPen = BalLine
+            ' The divider and circle share pen iPterPen and the leader colour. The leader itself
+            ' used pen iTxtPen, set at the start of the pass.
+            DbObj.DefPen = iPterPen
 
             DbObj.DefLineStyle = 1
             DbObj.SetUndoMode(0)
@@ -792,7 +792,7 @@ Public Class fmMain
             DbObj.SelOnEnt(ln_ent)
 
             'バルーン作成４
-            ln_ent = DbObj.putcircle(pPss(0), pPss(1), psMold / 2 / Sm)
+            ln_ent = DbObj.putcircle(pCenter(0), pCenter(1), dMarkSize / 2 / Sm)
 
             DbObj.SelOnEnt(ln_ent)
             DbObj.DefColorEx = iColorEx
@@ -835,7 +835,7 @@ Public Class fmMain
 
             ' Incremented only after a full placement, so an aborted pick never uses up a number
             ' or letter.
-            DigitL = DigitL + 1
+            iCount = iCount + 1
 
         Loop
 
