@@ -62,15 +62,7 @@ Public Class fmMain
     ''' sharing one reference.
     ''' </summary>
     Private Function GetAppObject() As Object
-        Dim strProgID As String
-        Dim strFile As String
-        Dim appobj As Object
-
-        strProgID = "MDrafWin.Application"
-        strFile = ""
-        appobj = GetObject(strFile, strProgID)
-
-        GetAppObject = appobj
+        Return GetObject("", "MDrafWin.Application")
     End Function
 
     Public Sub GetAppObj()
@@ -594,7 +586,7 @@ exitcase:
         ' Tm_c1 and Tm_c2 are the X and Y drop from the top vertex to the next vertex
         ' counterclockwise. Example for num = 4 and R = 10: StartAngle 90, StartAngle2 45, TriDef
         ' 14.142, Tm_c1 = Tm_c2 = 10, so the first edge runs from (cx, cy + 10) to (cx - 10, cy).
-        StartAngle = 360 / Val(num)             '頂点の角度
+        StartAngle = 360 / num             '頂点の角度
         StartAngle2 = 90 - (180 - StartAngle) / 2
         TriDef = Sin(StartAngle / 2 * toRad) * Mtksize * 2
         Tm_c1 = Cos(StartAngle2 * toRad) * TriDef
@@ -637,7 +629,7 @@ exitcase:
             sxTmp(1) = sx(1) - rcx(1)
 
             '頂点の角度ずつ回転
-            rotAngle = StartAngle * CDbl(cnt) * toRad
+            rotAngle = StartAngle * cnt * toRad
             ' This is the standard 2D rotation about rcx. Both ends are shifted to the origin
             ' first (pntTmp, sxTmp), rotated, then shifted back.
             lineX(0) = Cos(rotAngle) * pntTmp(0) - Sin(rotAngle) * pntTmp(1) + rcx(0)
@@ -691,7 +683,7 @@ exitcase:
         ' Deg(i) is the angle of vertex i, matching MakePoly's numbering. For num = 6 the table
         ' holds 90, 150, 210, 270, 330, 390, 450. Deg has only 13 slots, so num may be at most 12,
         ' which the SetPoly list keeps to.
-        transDeg = 360 / Val(num)
+        transDeg = 360 / num
         Deg(0) = 90                                             '頂点の角度
         For i = 1 To num
             Deg(i) = Deg(i - 1) + transDeg
@@ -805,10 +797,6 @@ exitcase:
         Dim ret As Boolean
         Dim WText As String
 
-        Dim PolyNo As String
-        Dim Sizeno As String
-        Dim iniFile As String
-
         If Me.InputMode1.Checked = True Then
             WText = "1"
         Else
@@ -818,47 +806,26 @@ exitcase:
         ret = WritePrivateProfileString("Baloon", "MODE", WText, GetAppFile("DrawEx.ini"))
 
         WText = Me.SetPoly.Text
-        PolyNo = "Baloon"
-        Sizeno = "POLY"
-        iniFile = GetAppFile("DrawEx.ini")
-        ret = WritePrivateProfileString(PolyNo, Sizeno, WText, iniFile)
+        ret = WritePrivateProfileString("Baloon", "POLY", WText, GetAppFile("DrawEx.ini"))
 
         WText = Me.BSize.Text
-        PolyNo = "Baloon"
-        Sizeno = "SIZE"
-        iniFile = GetAppFile("DrawEx.ini")
-        ret = WritePrivateProfileString(PolyNo, Sizeno, WText, iniFile)
+        ret = WritePrivateProfileString("Baloon", "SIZE", WText, GetAppFile("DrawEx.ini"))
 
         WText = Me.BText.Text
-        PolyNo = "Baloon"
-        Sizeno = "TEXT"
-        iniFile = GetAppFile("DrawEx.ini")
-        ret = WritePrivateProfileString(PolyNo, Sizeno, WText, iniFile)
+        ret = WritePrivateProfileString("Baloon", "TEXT", WText, GetAppFile("DrawEx.ini"))
 
-        PolyNo = "Baloon"
-        Sizeno = "Array"
-        iniFile = GetAppFile("DrawEx.ini")
-        ret = WritePrivateProfileString(PolyNo, Sizeno, strArray, iniFile)
+        ret = WritePrivateProfileString("Baloon", "Array", strArray, GetAppFile("DrawEx.ini"))
 
         ' A CheckState converted to text becomes its number, so Checked is stored as "1", which is
         ' what Load tests for.
         WText = Me.chkSymbol.CheckState             '2010/03/10
-        PolyNo = "Baloon"
-        Sizeno = "ChSymb"
-        iniFile = GetAppFile("DrawEx.ini")
-        ret = WritePrivateProfileString(PolyNo, Sizeno, WText, iniFile)
+        ret = WritePrivateProfileString("Baloon", "ChSymb", WText, GetAppFile("DrawEx.ini"))
 
         WText = G_DEF_COLOR_Line        '2010/03/10
-        PolyNo = "Baloon"
-        Sizeno = "LColor"
-        iniFile = GetAppFile("DrawEx.ini")
-        ret = WritePrivateProfileString(PolyNo, Sizeno, WText, iniFile)
+        ret = WritePrivateProfileString("Baloon", "LColor", WText, GetAppFile("DrawEx.ini"))
 
         WText = G_DEF_COLOR_Moji        '2010/03/10
-        PolyNo = "Baloon"
-        Sizeno = "TColor"
-        iniFile = GetAppFile("DrawEx.ini")
-        ret = WritePrivateProfileString(PolyNo, Sizeno, WText, iniFile)
+        ret = WritePrivateProfileString("Baloon", "TColor", WText, GetAppFile("DrawEx.ini"))
     End Sub
 
     ''' <summary>
@@ -872,20 +839,14 @@ exitcase:
         Dim ret As Integer
         Dim tmpr As String
         Dim retStr As String
-        Dim PolyNo As String
-        Dim Sizeno As String
-        Dim TextNo As String
         Me.StartPosition = FormStartPosition.CenterScreen
         ' The buffer must already be at least as long as the nSize of 255 passed to each read,
         ' because the API writes into it.
         tmpr = New String(" ", 255)
-        PolyNo = "Baloon"
-        Sizeno = "MODE"
-        TextNo = "0"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
+        ret = GetPrivateProfileString("Baloon", "MODE", "0", tmpr, 255, GetAppFile("DrawEx.ini"))
         retStr = tmpr.Substring(0, ret)   '文字列の方法でないとエラーになる
 
-        If retStr.ToString = "1" Then
+        If retStr = "1" Then
             ' Setting the radio button fires its CheckedChanged handler, which sets the initial
             ' enabled state of BText, Label3 and cmdSetUp.
             Me.InputMode1.Checked = True
@@ -893,60 +854,39 @@ exitcase:
             Me.InputMode0.Checked = True
         End If
 
-        PolyNo = "Baloon"
-        Sizeno = "POLY"
-        TextNo = "3"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
+        ret = GetPrivateProfileString("Baloon", "POLY", "3", tmpr, 255, GetAppFile("DrawEx.ini"))
         Me.SetPoly.Text = tmpr.Substring(0, ret)   '文字列の方法でないとエラーになる
 
-        PolyNo = "Baloon"
-        Sizeno = "SIZE"
-        TextNo = "10"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
+        ret = GetPrivateProfileString("Baloon", "SIZE", "10", tmpr, 255, GetAppFile("DrawEx.ini"))
         Me.BSize.Text = tmpr.Substring(0, ret)   '文字列の方法でないとエラーになる
 
-        PolyNo = "Baloon"
-        Sizeno = "TEXT"
-        TextNo = "4"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
+        ret = GetPrivateProfileString("Baloon", "TEXT", "4", tmpr, 255, GetAppFile("DrawEx.ini"))
         Me.BText.Text = Split(tmpr.Substring(0, ret), vbNullChar)(0)   '文字列の方法でないとエラーになる
 
         ' This seeds the fallback value that BSize_Leave restores on bad input.
         Msize = Me.BSize.Text
 
-        PolyNo = "Baloon"
-        Sizeno = "Array"
-        TextNo = "1,1,1,0,0,65,1,0,,,"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
+        ret = GetPrivateProfileString("Baloon", "Array", "1,1,1,0,0,65,1,0,,,", tmpr, 255, GetAppFile("DrawEx.ini"))
         ' The default string has empty bracket fields and one extra empty field at the end, which
         ' the parser never reads.
         strArray = Split(tmpr.Substring(0, ret), vbNullChar)(0)
 
-        PolyNo = "Baloon"
-        Sizeno = "ChSymb"
-        TextNo = "0"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
+        ret = GetPrivateProfileString("Baloon", "ChSymb", "0", tmpr, 255, GetAppFile("DrawEx.ini"))
         retStr = tmpr.Substring(0, ret)   '文字列の方法でないとエラーになる
-        If retStr.ToString = "1" Then
+        If retStr = "1" Then
             ' The saved value overrides the Checked state set in the designer.
             Me.chkSymbol.Checked = True
         Else
             Me.chkSymbol.Checked = False
         End If
 
-        PolyNo = "Baloon"
-        Sizeno = "LColor"
-        TextNo = "1"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
+        ret = GetPrivateProfileString("Baloon", "LColor", "1", tmpr, 255, GetAppFile("DrawEx.ini"))
         ' The text is converted to Integer implicitly. A value that is not numeric fails with a
         ' conversion error while the form loads.
         G_DEF_COLOR_Line = tmpr.Substring(0, ret)
 
-        PolyNo = "Baloon"
-        Sizeno = "TColor"
-        TextNo = "1"
-        ret = GetPrivateProfileString(PolyNo, Sizeno, TextNo, tmpr, 255, GetAppFile("DrawEx.ini"))
-        G_DEF_COLOR_Moji = CStr(tmpr.Substring(0, ret))
+        ret = GetPrivateProfileString("Baloon", "TColor", "1", tmpr, 255, GetAppFile("DrawEx.ini"))
+        G_DEF_COLOR_Moji = tmpr.Substring(0, ret)
 
         ' Items 0 to 15 are color numbers 1 to 16, item 16 opens the color picker, and item 17 is
         ' added only for a color number above 16. Both combos must keep this order.
@@ -1907,7 +1847,6 @@ exitcase:
     Private Sub CmbLineColor_DrawItem(sender As System.Object, e As System.Windows.Forms.DrawItemEventArgs) Handles CmbLineColor.DrawItem
         Dim rect As Rectangle
         e.DrawBackground()
-        Dim combo As ComboBox = CType(sender, ComboBox)
         rect = New Rectangle(e.Bounds.X + 5, e.Bounds.Y + 2, e.Bounds.Width - 10, 8)
         Select Case e.Index
             Case 0
@@ -2148,7 +2087,6 @@ exitcase:
             ' The picker entry is drawn as text instead of a swatch.
             Case 16
                 Dim aFont As New Font("MSゴシック", 8)
-                Dim format As New StringFormat
                 Dim text As String = "色選択..."
                 e.Graphics.DrawString(text, aFont, Brushes.Black, e.Bounds.X + 1, e.Bounds.Y + 1)
                 aFont.Dispose()
@@ -2187,7 +2125,6 @@ exitcase:
     Private Sub CmbMojiColor_DrawItem(sender As System.Object, e As System.Windows.Forms.DrawItemEventArgs) Handles CmbMojiColor.DrawItem
         Dim rect As Rectangle
         e.DrawBackground()
-        Dim combo As ComboBox = CType(sender, ComboBox)
         rect = New Rectangle(e.Bounds.X + 5, e.Bounds.Y + 2, e.Bounds.Width - 10, 8)
         Select Case e.Index
             Case 0
@@ -2427,7 +2364,6 @@ exitcase:
                 br.Dispose()
             Case 16
                 Dim aFont As New Font("MSゴシック", 8)
-                Dim format As New StringFormat
                 Dim text As String = "色選択..."
                 e.Graphics.DrawString(text, aFont, Brushes.Black, e.Bounds.X + 1, e.Bounds.Y + 1)
                 aFont.Dispose()

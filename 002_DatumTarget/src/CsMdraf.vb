@@ -66,9 +66,9 @@ Public Class CsMdraf
         End If
         reg.Close()
 
-        ' The quotes keep a path with spaces intact. Style 2 starts the program minimized with
-        ' focus. Shell does not wait for it, and 0 means no process started.
-        MdrafAppId = Shell("""" & ExecPath & "\MDrafSpr.exe" & """", 2)  '2003.05.06 センターだと全体が見えないので改善（修正）
+        ' The quotes keep a path with spaces intact. Shell does not wait for the program, and 0
+        ' means no process started.
+        MdrafAppId = Shell("""" & ExecPath & "\MDrafSpr.exe" & """", AppWinStyle.MinimizedFocus)  '2003.05.06 センターだと全体が見えないので改善（修正）
         If MdrafAppId = 0 Then
             Return False
         End If

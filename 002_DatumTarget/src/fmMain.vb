@@ -11,7 +11,6 @@ Public Class fmMain
 
     ' ベースデータ変換クラスの生成
 #Disable Warning BC42105 ' 関数にすべてのコード パスから値が返されるわけではありません
-#Disable Warning BC42105 ' 関数にすべてのコード パスから値が返されるわけではありません
 
     Private cMdraf As New CsMdraf
 
@@ -101,10 +100,7 @@ Public Class fmMain
     ''' a running one. The application's own COM registration decides which instance that gives.
     ''' </summary>
     Private Function GetAppObject() As Object
-        Dim [cObj] As Object             ' OLEコンテナコントロール
-
-        [cObj] = GetObject("", "MDrafWin.Application")
-        Return [cObj]
+        Return GetObject("", "MDrafWin.Application")
 
     End Function
     ''' <summary>
@@ -255,7 +251,7 @@ Public Class fmMain
                             ByVal x2 As Double, ByVal y2 As Double) As Double
         ' Gives the same result as Sqrt(dx^2 + dy^2) for any two distinct points; for example
         ' (0,0) and (3,4) give 5. Coincident points match no branch and return 0.
-        Dim D, MyDistance, X, Y As Double
+        Dim D, X, Y As Double
         If x1 < x2 And y1 < y2 Then
             X = x2 - x1
             Y = y2 - y1
@@ -307,8 +303,7 @@ Public Class fmMain
             Y = System.Math.Abs(Y)
             D = Y
         End If
-        MyDistance = D
-        Return MyDistance
+        Return D
     End Function
     Public Sub CalcPolor(ByVal cp As Vector, ByVal ang As Double, ByVal LenG As Double, ByRef entp As Vector)
 
@@ -404,7 +399,6 @@ Public Class fmMain
         Dim LenG, ang As Double
         Dim SplitArrayT() As String
         Dim SplitArrayU() As String
-        Dim M_Data As String
         '
         Dim bTop As Boolean   '上段選択チェックボックスの状態をbool値で取得
         Dim bLow As Boolean   '下段選択チェックボックスの状態をbool値で取得
@@ -705,7 +699,6 @@ Public Class fmMain
                 Exit Do
             End If
 
-            M_Data = ""
             'データの入力を行うタイミング/ここでやる
             DbObj.SetUndoMode(1)
             'バルーン作成１
@@ -1003,7 +996,7 @@ Public Class fmMain
         lngRet = GetPrivateProfileString("2BAL", "Opt1", "1", tmpName, 255, GetAppFile("DrawEx.ini"))
         ' Substring(0, lngRet) drops the unused, space-filled part of the buffer.
         stValue = tmpName.Substring(0, lngRet)
-        If stValue.ToString() = "1" Then
+        If stValue = "1" Then
             Option1_0.Checked = True
         Else
             Option1_1.Checked = True
@@ -1011,7 +1004,7 @@ Public Class fmMain
         '下段データのオプション選択(2015/1/16 add)
         lngRet = GetPrivateProfileString("2BAL", "Opt2", "1", tmpName, 255, GetAppFile("DrawEx.ini"))
         stValue = tmpName.Substring(0, lngRet)
-        If stValue.ToString() = "1" Then
+        If stValue = "1" Then
             Option2_0.Checked = True
         Else
             Option2_1.Checked = True
@@ -1054,7 +1047,7 @@ Public Class fmMain
         'ブロック化
         lngRet = GetPrivateProfileString("2BAL", "ChSymb", "0", tmpName, 255, GetAppFile("DrawEx.ini"))
         stValue = tmpName.Substring(0, lngRet)
-        If stValue.ToString() = "1" Then
+        If stValue = "1" Then
             chkSymbol.Checked = True
         Else
             chkSymbol.Checked = False
@@ -2609,7 +2602,6 @@ Public Class fmMain
                     colorG.Dispose()
                 Case 16
                     Dim fnt As New Font("MSゴシック", 8)
-                    Dim sf As New StringFormat()
                     Dim Str1 As String = "色選択..."
                     e.Graphics.DrawString(Str1, fnt, Brushes.Black, e.Bounds.X + 1, e.Bounds.Y + 1)
                     fnt.Dispose()
@@ -2923,7 +2915,6 @@ Public Class fmMain
                     colorG.Dispose()
                 Case 16
                     Dim fnt As New Font("MSゴシック", 8)
-                    Dim sf As New StringFormat()
                     Dim Str1 As String = "色選択..."
                     e.Graphics.DrawString(Str1, fnt, Brushes.Black, e.Bounds.X + 1, e.Bounds.Y + 1)
                     fnt.Dispose()
