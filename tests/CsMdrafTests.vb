@@ -1,5 +1,4 @@
 Imports DatumTarget
-Imports Microsoft.Win32
 
 ''' <summary>
 ''' The CAD wrapper's public calls, through the stand-ins.

@@ -4,8 +4,6 @@
 ' class with only the members that the project calls. All instances share one running
 ' application: one active document with one DB. Point picks come from the file named by the
 ' environment variable MDRAF_PICKS, and ReDrawAll prints the drawing, one entity a line.
-Imports System.Globalization
-Imports System.IO
 
 Public Module Program
     Const StyleKey As String = "Software\Sybelix\Spirit\2014\General"
